@@ -1,0 +1,725 @@
+Namespace ASP
+Partial Public Class dialysis_postdialysisassessment_aspx
+    Inherits Global.Dialysis_PostDialysisAssessment
+
+    '''<summary>
+    '''__BuildControl__control30 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control30() As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
+        ctrl1.Align = "left"
+        ctrl1.NoWrap = true
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead ")
+        Dim ctrl2 As Global.System.Web.UI.DataBoundLiteralControl
+        ctrl2 = Me.__BuildControl__control31
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(ctrl2)
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control33 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control33() As Global.System.Web.UI.WebControls.ImageButton
+        Dim ctrl As Global.System.Web.UI.WebControls.ImageButton
+        Dim ctrl1 As Global.System.Web.UI.WebControls.ImageButton
+        ctrl1 = New Global.System.Web.UI.WebControls.ImageButton
+        ctrl1.ApplyStyleSheetSkin(Me)
+        ctrl1.ID = "DietListingimgDelete"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("title", "Clear")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("Style", "padding: 0px; cursor: pointer;")
+        ctrl1.CssClass = "NewButton close"
+        ctrl1.ImageUrl = "../Img/Clear.png"
+        ctrl1.ToolTip = "Delete Row"
+        ctrl1.CommandName = "Deleterow"
+        AddHandler ctrl1.DataBinding, AddressOf Me.__DataBinding__control33
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    Public Sub __DataBinding__control33(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+        Dim target As Global.System.Web.UI.WebControls.ImageButton
+        target = CType(sender,Global.System.Web.UI.WebControls.ImageButton)
+        Dim Container As Global.System.Web.UI.WebControls.RepeaterItem
+        Container = CType(target.BindingContainer,Global.System.Web.UI.WebControls.RepeaterItem)
+        CType(target,Global.System.Web.UI.IAttributeAccessor).SetAttribute("data-slno", Global.System.Convert.ToString(Container.DataItem("DMN_SLNO"),Global.System.Globalization.CultureInfo.CurrentCulture))
+        target.CommandArgument = Global.System.Convert.ToString(Container.DataItem("DMN_SLNO"),Global.System.Globalization.CultureInfo.CurrentCulture)
+    End Sub
+    
+    '''<summary>
+    '''__BuildControl__control32 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control32() As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
+        ctrl1.Align = "left"
+        ctrl1.NoWrap = true
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead ")
+        Dim ctrl2 As Global.System.Web.UI.WebControls.ImageButton
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
+        ctrl2 = Me.__BuildControl__control33
+        parser.AddParsedSubObject(ctrl2)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control35 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control35() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hdnMediName"
+        AddHandler ctrl1.DataBinding, AddressOf Me.__DataBinding__control35
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    Public Sub __DataBinding__control35(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+        Dim target As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        target = CType(sender,Global.System.Web.UI.HtmlControls.HtmlInputHidden)
+        Dim Container As Global.System.Web.UI.WebControls.RepeaterItem
+        Container = CType(target.BindingContainer,Global.System.Web.UI.WebControls.RepeaterItem)
+        target.Value = Global.System.Convert.ToString(Container.DataItem("ITC_DESC"),Global.System.Globalization.CultureInfo.CurrentCulture)
+    End Sub
+    
+    '''<summary>
+    '''__BuildControl__control34 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control34() As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
+        Dim ctrl2 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
+        ctrl2 = Me.__BuildControl__control35
+        parser.AddParsedSubObject(ctrl2)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Sub __BuildControl__control17(ByVal __ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCellCollection)
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl = Me.__BuildControl__control18
+        __ctrl.Add(ctrl)
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl1 = Me.__BuildControl__control20
+        __ctrl.Add(ctrl1)
+        Dim ctrl2 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl2 = Me.__BuildControl__control22
+        __ctrl.Add(ctrl2)
+        Dim ctrl3 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl3 = Me.__BuildControl__control24
+        __ctrl.Add(ctrl3)
+        Dim ctrl4 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl4 = Me.__BuildControl__control30
+        __ctrl.Add(ctrl4)
+        Dim ctrl5 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl5 = Me.__BuildControl__control32
+        __ctrl.Add(ctrl5)
+        Dim ctrl6 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl6 = Me.__BuildControl__control34
+        __ctrl.Add(ctrl6)
+    End Sub
+    
+    '''<summary>
+    '''__BuildControl__control16 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control16() As Global.System.Web.UI.HtmlControls.HtmlTableRow
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableRow
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableRow
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableRow
+        ctrl1.TemplateControl = Me
+        ctrl1.ID = "trvital"
+        Me.__BuildControl__control17(ctrl1.Cells)
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Sub __BuildControl__control15(ByVal __ctrl As Global.System.Web.UI.Control)
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableRow
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                    "))
+        ctrl = Me.__BuildControl__control16
+        parser.AddParsedSubObject(ctrl)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                "))
+    End Sub
+    
+    '''<summary>
+    '''__BuildControl__control37 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control37() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFootItemSlno"
+        ctrl1.Value = ""
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control38 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control38() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFooterSerialNo"
+        ctrl1.Value = "NIL"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control39 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control39() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFooterItemCancel"
+        ctrl1.Value = "I"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control40 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control40() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFooterDietOrder"
+        ctrl1.Value = ""
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control41 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control41() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl1.ID = "txtMedDesc"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 75%")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control42 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control42() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFooterMedDesc"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control43 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control43() As Global.System.Web.UI.WebControls.Label
+        Dim ctrl As Global.System.Web.UI.WebControls.Label
+        Dim ctrl1 As Global.System.Web.UI.WebControls.Label
+        ctrl1 = New Global.System.Web.UI.WebControls.Label
+        ctrl1.TemplateControl = Me
+        ctrl1.ApplyStyleSheetSkin(Me)
+        ctrl1.ID = "lblMedCode"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control44 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control44() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFooterMedCode"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control45 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control45() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl1.ID = "txtRemarks"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 80%")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control46 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control46() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidfooterRemarks"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control47 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control47() As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "checkbox")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "chkGivenItem")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "margin-left: 8px;")
+        ctrl1.ID = "ChkGivenFooter"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control48 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control48() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "display: none; margin-left: 8px; margin-bottom: 3px")
+        ctrl1.ID = "txtDate"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control49 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control49() As Global.System.Web.UI.WebControls.ImageButton
+        Dim ctrl As Global.System.Web.UI.WebControls.ImageButton
+        Dim ctrl1 As Global.System.Web.UI.WebControls.ImageButton
+        ctrl1 = New Global.System.Web.UI.WebControls.ImageButton
+        ctrl1.TemplateControl = Me
+        ctrl1.ApplyStyleSheetSkin(Me)
+        ctrl1.ImageUrl = "../img/checkmark.png"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("Style", "padding: 0px; margin-top: 0px; margin-left: -25px;")
+        ctrl1.CommandName = "AddRow"
+        ctrl1.CssClass = "NewButton"
+        ctrl1.ID = "DietListingImagebtnAdd"
+        ctrl1.ToolTip = "Add Item"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Sub __BuildControl__control36(ByVal __ctrl As Global.System.Web.UI.Control)
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl2 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl3 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl4 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl5 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl6 As Global.System.Web.UI.WebControls.Label
+        Dim ctrl7 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl8 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl9 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl10 As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+        Dim ctrl11 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl12 As Global.System.Web.UI.WebControls.ImageButton
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(50737, 314, true))
+        ctrl = Me.__BuildControl__control37
+        parser.AddParsedSubObject(ctrl)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl1 = Me.__BuildControl__control38
+        parser.AddParsedSubObject(ctrl1)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl2 = Me.__BuildControl__control39
+        parser.AddParsedSubObject(ctrl2)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl3 = Me.__BuildControl__control40
+        parser.AddParsedSubObject(ctrl3)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td>" & vbCrLf & "                                                                "))
+        ctrl4 = Me.__BuildControl__control41
+        parser.AddParsedSubObject(ctrl4)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl5 = Me.__BuildControl__control42
+        parser.AddParsedSubObject(ctrl5)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl6 = Me.__BuildControl__control43
+        parser.AddParsedSubObject(ctrl6)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl7 = Me.__BuildControl__control44
+        parser.AddParsedSubObject(ctrl7)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td>" & vbCrLf & "                                                                "))
+        ctrl8 = Me.__BuildControl__control45
+        parser.AddParsedSubObject(ctrl8)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl9 = Me.__BuildControl__control46
+        parser.AddParsedSubObject(ctrl9)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td>" & vbCrLf & "                                                                "))
+        ctrl10 = Me.__BuildControl__control47
+        parser.AddParsedSubObject(ctrl10)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl11 = Me.__BuildControl__control48
+        parser.AddParsedSubObject(ctrl11)
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(51051, 352, true))
+        ctrl12 = Me.__BuildControl__control49
+        parser.AddParsedSubObject(ctrl12)
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(51403, 301, true))
+    End Sub
+    
+    '''<summary>
+    '''__BuildControlRepMedication control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControlRepMedication() As Global.System.Web.UI.WebControls.Repeater
+        Dim ctrl As Global.System.Web.UI.WebControls.Repeater
+        Dim ctrl1 As Global.System.Web.UI.WebControls.Repeater
+        ctrl1 = New Global.System.Web.UI.WebControls.Repeater
+        Me.RepMedication = ctrl1
+        ctrl1.TemplateControl = Me
+        ctrl1.HeaderTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control14)
+        ctrl1.ItemTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control15)
+        ctrl1.FooterTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control36)
+        ctrl1.ID = "RepMedication"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Sub __BuildControl__control13(ByVal __ctrl As Global.System.Web.UI.Control)
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputButton
+        Dim ctrl1 As Global.System.Web.UI.WebControls.Repeater
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                            "))
+        ctrl = Me.__BuildControlbtnRpeaterFill
+        parser.AddParsedSubObject(ctrl)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                            "))
+        ctrl1 = Me.__BuildControlRepMedication
+        parser.AddParsedSubObject(ctrl1)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                        "))
+    End Sub
+    
+    '''<summary>
+    '''__BuildControlupdRepeater control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControlupdRepeater() As Global.System.Web.UI.UpdatePanel
+        Dim ctrl As Global.System.Web.UI.UpdatePanel
+        Dim ctrl1 As Global.System.Web.UI.UpdatePanel
+        ctrl1 = New Global.System.Web.UI.UpdatePanel
+        Me.updRepeater = ctrl1
+        ctrl1.TemplateControl = Me
+        ctrl1.ContentTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control13)
+        ctrl1.ID = "updRepeater"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "overflow-x: auto; height: 20%;")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control50 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control50() As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
+        ctrl1 = New Global.System.Web.UI.WebControls.ListItem
+        ctrl1.Value = "NON"
+        ctrl1.Text = "None"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control51 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control51() As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
+        ctrl1 = New Global.System.Web.UI.WebControls.ListItem
+        ctrl1.Value = "CGH"
+        ctrl1.Text = "Can go home"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control52 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control52() As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
+        ctrl1 = New Global.System.Web.UI.WebControls.ListItem
+        ctrl1.Value = "ADN"
+        ctrl1.Text = "Admission"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control53 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control53() As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
+        ctrl1 = New Global.System.Web.UI.WebControls.ListItem
+        ctrl1.Value = "REO"
+        ctrl1.Text = "Refer to emergency for observetion"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control54 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control54() As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
+        ctrl1 = New Global.System.Web.UI.WebControls.ListItem
+        ctrl1.Value = "RPN"
+        ctrl1.Text = "Report to physican/nephorologist"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControlcmbFinStatus control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControlcmbFinStatus() As Global.System.Web.UI.HtmlControls.HtmlSelect
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlSelect
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlSelect
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlSelect
+        Me.cmbFinStatus = ctrl1
+        ctrl1.TemplateControl = Me
+        ctrl1.ID = "cmbFinStatus"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 98%; height: 22px; margin-left: 2px;")
+        Dim ctrl2 As Global.System.Web.UI.WebControls.ListItem
+        ctrl2 = Me.__BuildControl__control50
+        Dim ctrl3 As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl4 As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl5 As Global.System.Web.UI.WebControls.ListItem
+        Dim ctrl6 As Global.System.Web.UI.WebControls.ListItem
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(ctrl2)
+        ctrl3 = Me.__BuildControl__control51
+        parser.AddParsedSubObject(ctrl3)
+        ctrl4 = Me.__BuildControl__control52
+        parser.AddParsedSubObject(ctrl4)
+        ctrl5 = Me.__BuildControl__control53
+        parser.AddParsedSubObject(ctrl5)
+        ctrl6 = Me.__BuildControl__control54
+        parser.AddParsedSubObject(ctrl6)
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControltxtNextDialDate control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControltxtNextDialDate() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        Me.txtNextDialDate = ctrl1
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl1.Disabled = true
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "input_txt")
+        ctrl1.ID = "txtNextDialDate"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 57px; margin-left: 2px;")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControltxtSession control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControltxtSession() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        Me.txtSession = ctrl1
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl1.ID = "txtSession"
+        ctrl1.Disabled = true
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "clstext")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 58px;")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControlhidSession control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControlhidSession() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Me.hidSession = ctrl1
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.Value = ""
+        ctrl1.ID = "hidSession"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControlbtnNewSchedule control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControlbtnNewSchedule() As Global.System.Web.UI.HtmlControls.HtmlInputButton
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputButton
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputButton
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputButton
+        Me.btnNewSchedule = ctrl1
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "button")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "NewButton")
+        ctrl1.ID = "btnNewSchedule"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "display: none;")
+        ctrl1.Value = "Create Schedule"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control56 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control56() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidDUSlno"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control57 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control57() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl1.ID = "txtDialyserBrand"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "Mandatory")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 127px; margin-top: 2px; text-align: left")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control58 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control58() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidDialyserBrand"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+    '''<summary>
+    '''__BuildControl__control59 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control59() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl1.ID = "txtDialyserType"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "Mandatory")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 127px; margin-top: 2px; text-align: left")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+    
+End Class
+End Namespace
