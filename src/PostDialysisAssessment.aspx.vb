@@ -738,6 +738,36 @@ Public Class Dialysis_PostDialysisAssessment
             Return ""
         End Try
     End Function
+#Region "Lookups"
+    ' The browser's lookups: code and name of each master row whose name holds the typed text.
+    <WebMethod()>
+    Public Shared Function GetStaff(ByVal prefix As String) As Dictionary(Of String, String)
+        Return ToLookup(New DialysisBLL().GetDialysisStaff(prefix, ""))
+    End Function
+    <WebMethod()>
+    Public Shared Function GetDoctors(ByVal prefix As String) As Dictionary(Of String, String)
+        Return ToLookup(New DialysisBLL().GetDoctors(prefix))
+    End Function
+    <WebMethod()>
+    Public Shared Function GetMedicines(ByVal prefix As String) As Dictionary(Of String, String)
+        Return ToLookup(New DialysisBLL().GetMedicines(prefix))
+    End Function
+    <WebMethod()>
+    Public Shared Function GetDialyserBrands(ByVal prefix As String) As Dictionary(Of String, String)
+        Return ToLookup(New DialysisBLL().GetDialyserBrands(prefix))
+    End Function
+    <WebMethod()>
+    Public Shared Function GetDialyserTypes(ByVal prefix As String) As Dictionary(Of String, String)
+        Return ToLookup(New DialysisBLL().GetDialyserTypes(prefix))
+    End Function
+    <WebMethod()>
+    Public Shared Function GetSessions(ByVal prefix As String) As Dictionary(Of String, String)
+        Return ToLookup(New DialysisBLL().GetDialysisSessions(prefix))
+    End Function
+    Private Shared Function ToLookup(ByVal _dt As DataTable) As Dictionary(Of String, String)
+        Return _dt.Rows.Cast(Of DataRow).ToDictionary(Function(r) r(0).ToString, Function(r) r(1).ToString)
+    End Function
+#End Region
     Private Sub FillDialysateData()
         Try
 

@@ -474,7 +474,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         ctrl1.TemplateControl = Me
         ctrl1.ContentTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control13)
         ctrl1.ID = "updRepeater"
-        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "overflow-x: auto; height: 20%;")
+        If TypeOf ctrl1 Is Global.System.Web.UI.IAttributeAccessor Then CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "overflow-x: auto; height: 20%;")
         ctrl = ctrl1
         Return ctrl
     End Function

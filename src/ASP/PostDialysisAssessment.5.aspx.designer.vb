@@ -457,7 +457,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         ctrl.TemplateControl = Me
         ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control134))
         ctrl.ID = "updatepanel9"
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "float: right; margin-left: -25px;")
+        If TypeOf ctrl Is IAttributeAccessor Then CType(ctrl, IAttributeAccessor).SetAttribute("style", "float: right; margin-left: -25px;")
         __BuildControl__control135(ctrl.Triggers)
         Return ctrl
     End Function

@@ -7,6 +7,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Partial Public Class dialysis_postdialysisassessment_aspx
         Inherits Global.Dialysis_PostDialysisAssessment
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
 
@@ -308,7 +309,7 @@ Namespace ASP
             upd1 = ctrl
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control11))
             ctrl.ID = "upd1"
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "line-height: 4px;")
+            If TypeOf ctrl Is IAttributeAccessor Then CType(ctrl, IAttributeAccessor).SetAttribute("style", "line-height: 4px;")
             Return ctrl
         End Function
 
