@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Builds the page and runs it on this machine, all on 127.0.0.1: PostgreSQL (a cluster of its own in run/),
 # Mono's FastCGI server on the precompiled site that the build lays out in site/, and nginx in front.
-#   ./app start   build, start everything (the database is made and seeded the first time), print the URL
+#   ./app start   build, (re)start everything (the database is made and seeded the first time), print the URL
 #   ./app stop    stop what start started
 #   ./app test    build, start on a freshly seeded database, run the tests, stop
 set -euo pipefail
@@ -36,6 +36,7 @@ database() {
 }
 
 start() {
+    stop
     build
     database "${1:-}"
     nohup fastcgi-mono-server4 --applications=/:"$SITE" --socket=tcp:127.0.0.1:$FCGI_PORT \
@@ -63,7 +64,10 @@ run_tests() {
     dotnet build tests/Tests.vbproj -nologo -v:q -clp:ErrorsOnly
     start fresh
     trap stop EXIT
-    mono tests/bin/xunit.console.exe tests/bin/Tests.dll -noshadow -xml "$RUN/tests.xml"
+    local rc=0
+    mono tests/bin/xunit.console.exe tests/bin/Tests.dll -noshadow -xml "$RUN/tests.xml" || rc=$?
+    grep -o '<assembly [^>]*>' "$RUN/tests.xml" | sed -E 's/.* passed="([0-9]+)" failed="([0-9]+)".*/\1 passed, \2 failed/'
+    return $rc
 }
 
 case "${1:-}" in

@@ -899,7 +899,7 @@ Public Class Dialysis_PostDialysisAssessment
                     _exprStr = "Slno='" & CType(u1.FindControl("hidSlno"), HtmlInputHidden).Value & "'"
                     If Not _dt.Select("Slno='" & CType(u1.FindControl("hidSlno"), HtmlInputHidden).Value & "'").Count = 0 And hdnMode.Value = "E" Then
                         dr = _dt.Select("Slno='" & CType(u1.FindControl("hidSlno"), HtmlInputHidden).Value & "'").FirstOrDefault
-                        dr("SAVED") = 1
+                        dr("SAVED") = CType(u1.FindControl("HidSaved"), HtmlInputHidden).Value
                         dr("REMOVED") = CType(u1.FindControl("hidRemoved"), HtmlInputHidden).Value
                     Else
                         dr = _dt.NewRow()

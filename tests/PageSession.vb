@@ -31,7 +31,7 @@ Public Class PageSession
     ' The fields a browser sends: enabled inputs, checked boxes, selects and text areas.
     Public Function Fields() As Dictionary(Of String, String)
         Dim form As New Dictionary(Of String, String)
-        For Each m As Match In Regex.Matches(Html, "<(input|select|textarea)\b([^>]*)>(?:([\s\S]*?)</\1>)?")
+        For Each m As Match In Regex.Matches(Html, "<(input|select|textarea)\b((?:[^>""]|""[^""]*"")*)>(?:([\s\S]*?)</\1>)?")
             Dim a = Attributes(m.Groups(2).Value)
             If Not a.ContainsKey("name") OrElse a.ContainsKey("disabled") Then Continue For
             Dim type = If(a.ContainsKey("type"), a("type"), "text")
@@ -61,16 +61,28 @@ Public Class PageSession
 
     ' The value that the page shows in the element with this id.
     Public Function Value(ByVal id As String) As String
-        Dim m = Regex.Match(Html, "<(input|select|textarea)\b[^>]*\bid=""" & id & """[^>]*>")
+        Dim m = Regex.Match(Html, "<(input|select|textarea)\b(?:[^>""]|""[^""]*"")*?\bid=""" & id & """(?:[^>""]|""[^""]*"")*>")
         If Not m.Success Then Return Nothing
         If m.Groups(1).Value = "textarea" Then
             Return HttpUtility.HtmlDecode(Regex.Match(Html.Substring(m.Index + m.Length), "^([\s\S]*?)</textarea>").Groups(1).Value.TrimStart(ChrW(13), ChrW(10)))
         End If
         If m.Groups(1).Value = "select" Then
-            Return Regex.Match(Html.Substring(m.Index), "<option[^>]*selected[^>]*value=""([^""]*)""|<option[^>]*value=""([^""]*)""[^>]*selected").Value
+            Dim o = Regex.Match(Html.Substring(m.Index), "<option[^>]*selected[^>]*value=""([^""]*)""|<option[^>]*value=""([^""]*)""[^>]*selected")
+            Return o.Groups(1).Value & o.Groups(2).Value
         End If
         Dim a = Attributes(m.Value)
         Return If(a.ContainsKey("value"), a("value"), "")
+    End Function
+
+    ' An attribute of the element with this id.
+    Public Function Attr(ByVal id As String, ByVal name As String) As String
+        Dim a = Attributes(Regex.Match(Html, "<\w+\b(?:[^>""]|""[^""]*"")*?\bid=""" & id & """(?:[^>""]|""[^""]*"")*>").Value)
+        Return If(a.ContainsKey(name), a(name), Nothing)
+    End Function
+
+    ' The name of the first field whose name ends with "$" and suffix, e.g. the footer's "RepMedication$ctl02$txtDate".
+    Public Function FieldName(ByVal suffix As String) As String
+        Return Regex.Match(Html, "name=""([^""]*\$" & Regex.Escape(suffix) & ")""").Groups(1).Value
     End Function
 
     ' A postback raised by target (a button's name, or an image button's name with a click point),
@@ -103,6 +115,17 @@ Public Class PageSession
             Dim body = Send(client.PostAsync(Site & "/" & name, New StringContent(json.Serialize(args), Encoding.UTF8, "application/json")))
             Return json.Deserialize(Of Dictionary(Of String, Object))(body)("d")
         End Using
+    End Function
+
+    ' Arranges a visit of P0001 today on prescription 1: started 3 hours ago by ST01, ended an hour ago by ST02.
+    Public Shared Function NewVisit(ByVal started As Boolean, ByVal ended As Boolean, Optional ByVal status As String = "N") As String
+        Return Query("insert into dialysis_visits (pt_no, dp_slno, dvd_date, ds_code, dvc_status, dvc_finyear, us_code,
+                             dvd_starttime, dvc_startstaffcode, dvd_endtime, dvc_endstaffcode)
+                      select 'P0001', 1, current_date, 'DS01', @p2, '0001', 'U001',
+                             case when @p0 then t - interval '3 hours' end, case when @p0 then 'ST01' end,
+                             case when @p1 then t - interval '1 hour' end, case when @p1 then 'ST02' end
+                        from (select date_trunc('minute', localtimestamp) as t) as now
+                      returning dv_slno", started, ended, status).Rows(0)(0).ToString()
     End Function
 
     Public Shared Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
