@@ -76,47 +76,30 @@ Namespace Cylaza.Sysatro.CAS.Core
         End Function
 
         Public Function GetDoctors(searchText As String) As DataTable
-            Return GetTable(
-                "select do_code as ""DO_CODE"", doc_name as ""DOC_NAME""
-                   from doctors
-                  where strpos(lower(doc_name), lower(@search)) > 0
-                  order by doc_name",
-                New NpgsqlParameter("search", searchText))
+            Return GetMaster("doctors", "DO_CODE", "DOC_NAME", searchText)
         End Function
 
         Public Function GetMedicines(searchText As String) As DataTable
-            Return GetTable(
-                "select itc_code as ""ITC_CODE"", itc_desc as ""ITC_DESC""
-                   from items
-                  where strpos(lower(itc_desc), lower(@search)) > 0
-                  order by itc_desc",
-                New NpgsqlParameter("search", searchText))
+            Return GetMaster("items", "ITC_CODE", "ITC_DESC", searchText)
         End Function
 
         Public Function GetDialyserBrands(searchText As String) As DataTable
-            Return GetTable(
-                "select db_code as ""DB_CODE"", dbc_desc as ""DBC_DESC""
-                   from dialyser_brands
-                  where strpos(lower(dbc_desc), lower(@search)) > 0
-                  order by dbc_desc",
-                New NpgsqlParameter("search", searchText))
+            Return GetMaster("dialyser_brands", "DB_CODE", "DBC_DESC", searchText)
         End Function
 
         Public Function GetDialyserTypes(searchText As String) As DataTable
-            Return GetTable(
-                "select dt_code as ""DT_CODE"", dtc_desc as ""DTC_DESC""
-                   from dialyser_types
-                  where strpos(lower(dtc_desc), lower(@search)) > 0
-                  order by dtc_desc",
-                New NpgsqlParameter("search", searchText))
+            Return GetMaster("dialyser_types", "DT_CODE", "DTC_DESC", searchText)
         End Function
 
         Public Function GetDialysisSessions(searchText As String) As DataTable
+            Return GetMaster("dialysis_sessions", "DS_CODE", "DSC_DESC", searchText)
+        End Function
+
+        ' Code and name of a master table's rows whose name contains searchText (any case), by name.
+        Private Function GetMaster(table As String, code As String, name As String, searchText As String) As DataTable
             Return GetTable(
-                "select ds_code as ""DS_CODE"", dsc_desc as ""DSC_DESC""
-                   from dialysis_sessions
-                  where strpos(lower(dsc_desc), lower(@search)) > 0
-                  order by dsc_desc",
+                String.Format("select {1} as ""{1}"", {2} as ""{2}"" from {0} where strpos(lower({2}), lower(@search)) > 0 order by {2}",
+                              table, code, name),
                 New NpgsqlParameter("search", searchText))
         End Function
 
