@@ -28,6 +28,9 @@ Public Class JobTests
         Assert.Equal({"90", "140"}, {s.Attr("txtSiBP", "data-min"), s.Attr("txtSiBP", "data-max")})
         Assert.Equal({"60", "90"}, {s.Attr("txtStDbp", "data-min"), s.Attr("txtStDbp", "data-max")})
         Assert.DoesNotContain("$('#divPostAss').show();", s.Html)
+        ' The page's literal markup and script come from its string resource.
+        Assert.Contains("<div id=""divPostAss"" style=""display: none;"">", s.Html)
+        Assert.Contains("function ShowError(title, text)", s.Html)
     End Sub
 
     <Fact>

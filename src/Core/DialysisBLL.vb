@@ -330,7 +330,7 @@ Namespace Cylaza.Sysatro.CAS.Core
                 For Each scheduled As DialysisVisit In visits
                     Execute(con,
                         "insert into dialysis_visits (pt_no, dp_slno, dvd_date, ds_code, dvc_status, dvc_finyear, us_code)
-                         values (@pt, @presc, @date, @session, @status, @finyear, @user)",
+                         values (@pt, @presc, @date, nullif(@session, ''), @status, @finyear, @user)",
                         New NpgsqlParameter("pt", scheduled.PatientNo),
                         New NpgsqlParameter("presc", scheduled.DialPrescSLNO),
                         New NpgsqlParameter("date", scheduled.DialVisitDate.Date),
