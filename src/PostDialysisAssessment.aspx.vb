@@ -73,6 +73,7 @@ Public Class Dialysis_PostDialysisAssessment
     Protected WithEvents form1 As HtmlForm
 
     Dim _genFun As New GenFunction
+    Dim _readOnly As Boolean = False
 #Region "Loading Details"
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If (Not Page.IsPostBack) Then
@@ -139,6 +140,7 @@ Public Class Dialysis_PostDialysisAssessment
         End If
 
         If _disableall = "C" AndAlso _editAllowed = "N" Then
+            _readOnly = True
             _genFun.RunScript(Me, "$(document).ready(function() {    $('input, select,  textarea').attr('disabled','disabled'); });", False)
         End If
     End Sub
@@ -249,6 +251,7 @@ Public Class Dialysis_PostDialysisAssessment
     End Function
 #Region "Post Assessment"
     Protected Sub BtnEndDialysis_ServerClick(sender As Object, e As EventArgs) Handles BtnEndDialysis.ServerClick
+        If _readOnly Then Exit Sub
         Dim _dlBll As New DialysisBLL
         Dim _ptBllObj As New PatientBLL
 
@@ -316,6 +319,7 @@ Public Class Dialysis_PostDialysisAssessment
         End If
     End Sub
     Protected Sub btnSavePassment_ServerClick(sender As Object, e As EventArgs) Handles btnSavePassment.ServerClick
+        If _readOnly Then Exit Sub
         Dim _dlBll As New DialysisBLL
         Dim _hdPostAsst As New HDPostAssessment
         Dim _bln As Boolean = False
@@ -586,7 +590,7 @@ Public Class Dialysis_PostDialysisAssessment
         Dim _dlBll As New DialysisBLL
         Dim _dt As DataTable
         _dt = _dlBll.GetNextDialysisDateDatbl(hidDvslno.Value.Trim)
-        If Not IsNothing(_dt) And _dt.Rows.Count > 0 Then
+        If Not IsNothing(_dt) AndAlso _dt.Rows.Count > 0 Then
             For Each _dr As DataRow In _dt.Rows
                 If IsDBNull(_dr("DVD_NEXTSCHDATE")) Then
                     txtNextDialDate.Value = ""
@@ -608,6 +612,7 @@ Public Class Dialysis_PostDialysisAssessment
     End Sub
 #End Region
     Protected Sub RepMedication_ItemCommand(ByVal source As Object, ByVal e As RepeaterCommandEventArgs) Handles RepMedication.ItemCommand
+        If _readOnly Then Exit Sub
         Dim _dlBll As DialysisBLL
         Dim _medication As New DialysisMedication
         Dim dt As New DataTable
@@ -633,9 +638,9 @@ Public Class Dialysis_PostDialysisAssessment
                     _chked = CType(e.Item.FindControl("ChkGivenFooter"), HtmlInputCheckBox)
                     _txtdate = CType(e.Item.FindControl("txtDate"), HtmlInputText)
                     If _hidcode.Value.Trim.Length <= 0 Then
-                        _genFun.RunScript(Me, "$('#RepMedication_txtMedDesc').focus;", False)
+                        _genFun.RunScript(Me, "$('[id$=_txtMedDesc]').focus();", False)
                         _genFun.RunScript(Me, "ShowError('Warning','" & "Please enter a medicine " & "');", False)
-                        _genFun.RunScript(Me, "$('#RepMedication_txtMedDesc').focus;", False)
+                        _genFun.RunScript(Me, "$('[id$=_txtMedDesc]').focus();", False)
                         Exit Sub
                     End If
                     Dim _rpeater As Repeater = RepMedication
@@ -652,7 +657,7 @@ Public Class Dialysis_PostDialysisAssessment
                     Next
                     Dim u As Control = RepMedication.Controls(RepMedication.Controls.Count - 1).Controls(0)
                     Dim txtchksd As HtmlInputText = CType(u.FindControl("txtMedDesc"), HtmlInputText)
-                    If dt.Select("ITC_DESC='" & txtchksd.Value & "'").Count = 0 Then
+                    If dt.Select("ITC_DESC='" & txtchksd.Value.Replace("'", "''") & "'").Count = 0 Then
                         dr = dt.NewRow
                         sln = sln + 1
                         dr("slno") = sln
@@ -692,6 +697,7 @@ Public Class Dialysis_PostDialysisAssessment
         FillRepeater()
     End Sub
     Protected Sub btnNewSchedule_ServerClick(sender As Object, e As EventArgs) Handles btnNewSchedule.ServerClick
+        If _readOnly Then Exit Sub
         Dim _dialvismastbll As DialysisBLL
         Dim _dialvismastdto As New DialysisVisit
         _dialvismastbll = New DialysisBLL
@@ -710,7 +716,10 @@ Public Class Dialysis_PostDialysisAssessment
                 _dialvismastdto.DialVisitStatus = "N"
                 _dialvismastdto.DSCode = hidSession.Value
                 If txtNextDialDate.Value <> "" Then
-                    _genFun.ConvertToDate(txtNextDialDate.Value, _dialvismastdto.DialVisitDate, "dd/MM/yyyy")
+                    If Not _genFun.ConvertToDate(txtNextDialDate.Value, _dialvismastdto.DialVisitDate, "dd/MM/yyyy") Then
+                        _genFun.RunScript(Me, "ShowError('Error','Error in next dialysis date');", True)
+                        Exit Sub
+                    End If
                 End If
                 _dialdto.lstScheduleDate.Add(_dialvismastdto)
                 Dim IsSaved = _dialvismastbll.SaveSchedule(_dialvismastdto, _dialdto.lstScheduleDate, "")

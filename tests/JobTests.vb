@@ -185,6 +185,13 @@ Public Class JobTests
                       s.Value("txtCathDrBy"), s.Value("txtnursenotes")})
         Assert.Equal("E", s.Value("hidMode"))
         Assert.DoesNotContain(DisableAll, New PageSession(PageSession.NewVisit(True, False)).Html)
+
+        ' The posts that the disabled inputs would send change nothing either.
+        s.PostBack("btnSavePassment", "txtWeight", "71.9")
+        Dim f = s.FieldName("hidFooterMedCode").Replace("hidFooterMedCode", "")
+        s.PostBack(f & "DietListingImagebtnAdd.x", f & "hidFooterMedCode", "IT004", f & "txtMedDesc", "Paracetamol 500 mg Tablet")
+        Assert.Equal({"70.2", "IT001"}, {Row("select hpn_ldprewgt from hd_post_assessments where dv_slno = 1000")(0).ToString(),
+                                         Row("select string_agg(itc_code, ',') from dialysis_medications where dv_slno = 1000")(0)})
     End Sub
 
     <Fact>
