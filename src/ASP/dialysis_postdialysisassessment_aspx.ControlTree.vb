@@ -14,6 +14,84 @@ Namespace ASP
         Private Shared __fileDependencies As Object
 
         <DebuggerNonUserCode()>
+        Private Function __BuildControlbtnSavePassment() As HtmlInputButton
+            Dim ctrl As New HtmlInputButton()
+            btnSavePassment = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "button")
+            CType(ctrl, IAttributeAccessor).SetAttribute("title", "Save")
+            ctrl.ID = "btnSavePassment"
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "margin-right: 36px; width: 135px; height: 30px; margin-left: 0; left: 5px;")
+            ctrl.Value = "Save [Alt+S]"
+            CType(ctrl, IAttributeAccessor).SetAttribute("class", "NewButton")
+            Return ctrl
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControlhidMode() As HtmlInputHidden
+            Dim ctrl As New HtmlInputHidden()
+            hidMode = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl.ID = "hidMode"
+            Return ctrl
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Sub __BuildControl__control134(ByVal __ctrl As Control)
+            Dim saveButton As HtmlInputButton
+            Dim modeField As HtmlInputHidden
+            Dim parser As IParserAccessor = __ctrl
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
+            saveButton = __BuildControlbtnSavePassment()
+            parser.AddParsedSubObject(saveButton)
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
+            modeField = __BuildControlhidMode()
+            parser.AddParsedSubObject(modeField)
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    "))
+        End Sub
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControl__control136() As AsyncPostBackTrigger
+            Dim ctrl As New AsyncPostBackTrigger()
+            ctrl.ControlID = "RptDialyserPreviousDetails"
+            ctrl.EventName = "DataBinding"
+            Return ctrl
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Sub __BuildControl__control135(ByVal __ctrl As UpdatePanelTriggerCollection)
+            Dim trigger As AsyncPostBackTrigger = __BuildControl__control136()
+            __ctrl.Add(trigger)
+        End Sub
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControlupdatepanel9() As UpdatePanel
+            Dim ctrl As New UpdatePanel()
+            updatepanel9 = ctrl
+            ctrl.TemplateControl = Me
+            ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control134))
+            ctrl.ID = "updatepanel9"
+            If TypeOf ctrl Is IAttributeAccessor Then CType(ctrl, IAttributeAccessor).SetAttribute("style", "float: right; margin-left: -25px;")
+            __BuildControl__control135(ctrl.Triggers)
+            Return ctrl
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControlbtnPrev() As HtmlButton
+            Dim ctrl As New HtmlButton()
+            btnPrev = ctrl
+            ctrl.TemplateControl = Me
+            ctrl.ID = "btnPrev"
+            CType(ctrl, IAttributeAccessor).SetAttribute("class", "NewButton")
+            CType(ctrl, IAttributeAccessor).SetAttribute("title", "Go to Previous")
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 140px; height: 30px;")
+            Dim parser As IParserAccessor = ctrl
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    Go to Previous [Alt+Z]"))
+            Return ctrl
+        End Function
+
+        <DebuggerNonUserCode()>
         Private Function __BuildControlbtnSkip() As HtmlButton
             Dim button As New HtmlButton()
             btnSkip = button

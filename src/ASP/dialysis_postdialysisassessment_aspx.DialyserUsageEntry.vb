@@ -5,6 +5,72 @@ Namespace ASP
 Partial Public Class dialysis_postdialysisassessment_aspx
     Inherits Global.Dialysis_PostDialysisAssessment
 
+    '''<summary>
+    '''__BuildControl__control56 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control56() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidDUSlno"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control57 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control57() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl1.ID = "txtDialyserBrand"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "Mandatory")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 127px; margin-top: 2px; text-align: left")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control58 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control58() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidDialyserBrand"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control59 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control59() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl1.ID = "txtDialyserType"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "Mandatory")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 127px; margin-top: 2px; text-align: left")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
     Private Function __BuildControl__control60() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __parser As Global.System.Web.UI.IParserAccessor
@@ -250,273 +316,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         __parser.AddParsedSubObject(__ctrl70)
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    </tr>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
     End Sub
-
-    Private Function __BuildControl__control75() As Global.System.Web.UI.DataBoundLiteralControl
-        Dim __ctrl As New System.Web.UI.DataBoundLiteralControl(2, 1)
-        __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-        __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control75
-
-        Return __ctrl
-    End Function
-
-    Public Sub __DataBind__control75(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim __ctrl As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
-        Dim container As System.Web.UI.WebControls.RepeaterItem = CType(__ctrl.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-
-        __ctrl.SetDataBoundString(0, System.Convert.ToString(container.ItemIndex + 1, System.Globalization.CultureInfo.CurrentCulture))
-    End Sub
-
-    Private Function __BuildControl__control76() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
-        __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-        __parser = __ctrl
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        __ctrl.ID = "hidSerialNo"
-
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control76
-        Return __ctrl
-    End Function
-
-    Public Sub __DataBinding__control76(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim __ctrl As System.Web.UI.HtmlControls.HtmlInputHidden = CType(sender, System.Web.UI.HtmlControls.HtmlInputHidden)
-        Dim container As System.Web.UI.WebControls.RepeaterItem = CType(__ctrl.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-
-        __ctrl.Value = System.Convert.ToString(IIf(IsDBNull(container.DataItem("DU_SLNO")), "", container.DataItem("DU_SLNO")), System.Globalization.CultureInfo.CurrentCulture)
-    End Sub
-
-    Private Function __BuildControl__control77() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
-        __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-        __parser = __ctrl
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        __ctrl.ID = "hidSlno"
-
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control77
-        Return __ctrl
-    End Function
-
-    Public Sub __DataBinding__control77(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim __ctrl As System.Web.UI.HtmlControls.HtmlInputHidden = CType(sender, System.Web.UI.HtmlControls.HtmlInputHidden)
-        Dim container As System.Web.UI.WebControls.RepeaterItem = CType(__ctrl.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-
-        __ctrl.Value = System.Convert.ToString(container.DataItem("Slno"), System.Globalization.CultureInfo.CurrentCulture)
-    End Sub
-
-    Private Function __BuildControl__control74() As Global.System.Web.UI.HtmlControls.HtmlTableCell
-        Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
-        __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
-
-        __parser = __ctrl
-        __ctrl.Align = "left"
-        __ctrl.NoWrap = True
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead")
-        Dim __ctrl75 As System.Web.UI.DataBoundLiteralControl
-        __ctrl75 = Me.__BuildControl__control75()
-        __parser.AddParsedSubObject(__ctrl75)
-        Dim __ctrl76 As System.Web.UI.HtmlControls.HtmlInputHidden
-        __ctrl76 = Me.__BuildControl__control76()
-        __parser.AddParsedSubObject(__ctrl76)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    "))
-        Dim __ctrl77 As System.Web.UI.HtmlControls.HtmlInputHidden
-        __ctrl77 = Me.__BuildControl__control77()
-        __parser.AddParsedSubObject(__ctrl77)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                "))
-        Return __ctrl
-    End Function
-
-    Private Function __BuildControl__control79() As Global.System.Web.UI.DataBoundLiteralControl
-        Dim __ctrl As New System.Web.UI.DataBoundLiteralControl(2, 1)
-        __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-        __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control79
-
-        Return __ctrl
-    End Function
-
-    Public Sub __DataBind__control79(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim __ctrl As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
-        Dim container As System.Web.UI.WebControls.RepeaterItem = CType(__ctrl.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-
-        __ctrl.SetDataBoundString(0, System.Convert.ToString(container.DataItem("DBC_DESC"), System.Globalization.CultureInfo.CurrentCulture))
-    End Sub
-
-    Private Function __BuildControl__control80() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
-        __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-        __parser = __ctrl
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        __ctrl.ID = "hidDialyserBrandName"
-
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control80
-        Return __ctrl
-    End Function
-
-    Public Sub __DataBinding__control80(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim __ctrl As System.Web.UI.HtmlControls.HtmlInputHidden = CType(sender, System.Web.UI.HtmlControls.HtmlInputHidden)
-        Dim container As System.Web.UI.WebControls.RepeaterItem = CType(__ctrl.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-
-        __ctrl.Value = System.Convert.ToString(container.DataItem("DBC_DESC"), System.Globalization.CultureInfo.CurrentCulture)
-    End Sub
-
-    Private Function __BuildControl__control81() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
-        __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-        __parser = __ctrl
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        __ctrl.ID = "hidDialyserBrandCode"
-
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control81
-        Return __ctrl
-    End Function
-
-    Public Sub __DataBinding__control81(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim __ctrl As System.Web.UI.HtmlControls.HtmlInputHidden = CType(sender, System.Web.UI.HtmlControls.HtmlInputHidden)
-        Dim container As System.Web.UI.WebControls.RepeaterItem = CType(__ctrl.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-
-        __ctrl.Value = System.Convert.ToString(container.DataItem("DB_CODE"), System.Globalization.CultureInfo.CurrentCulture)
-    End Sub
-
-    Private Function __BuildControl__control78() As Global.System.Web.UI.HtmlControls.HtmlTableCell
-        Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
-        __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
-
-        __parser = __ctrl
-        __ctrl.Align = "left"
-        __ctrl.NoWrap = True
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead")
-        Dim __ctrl79 As System.Web.UI.DataBoundLiteralControl
-        __ctrl79 = Me.__BuildControl__control79()
-        __parser.AddParsedSubObject(__ctrl79)
-        Dim __ctrl80 As System.Web.UI.HtmlControls.HtmlInputHidden
-        __ctrl80 = Me.__BuildControl__control80()
-        __parser.AddParsedSubObject(__ctrl80)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    "))
-        Dim __ctrl81 As System.Web.UI.HtmlControls.HtmlInputHidden
-        __ctrl81 = Me.__BuildControl__control81()
-        __parser.AddParsedSubObject(__ctrl81)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                "))
-        Return __ctrl
-    End Function
-
-    Private Function __BuildControl__control83() As Global.System.Web.UI.DataBoundLiteralControl
-        Dim __ctrl As New System.Web.UI.DataBoundLiteralControl(2, 1)
-        __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-        __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control83
-
-        Return __ctrl
-    End Function
-
-    Public Sub __DataBind__control83(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim __ctrl As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
-        Dim container As System.Web.UI.WebControls.RepeaterItem = CType(__ctrl.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-
-        __ctrl.SetDataBoundString(0, System.Convert.ToString(container.DataItem("DTC_DESC"), System.Globalization.CultureInfo.CurrentCulture))
-    End Sub
-
-    Private Function __BuildControl__control84() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
-        __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-        __parser = __ctrl
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        __ctrl.ID = "hidDialyser"
-
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control84
-        Return __ctrl
-    End Function
-
-    Public Sub __DataBinding__control84(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim __ctrl As System.Web.UI.HtmlControls.HtmlInputHidden = CType(sender, System.Web.UI.HtmlControls.HtmlInputHidden)
-        Dim container As System.Web.UI.WebControls.RepeaterItem = CType(__ctrl.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-
-        __ctrl.Value = System.Convert.ToString(container.DataItem("DTC_DESC"), System.Globalization.CultureInfo.CurrentCulture)
-    End Sub
-
-    Private Function __BuildControl__control85() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
-        __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-        __parser = __ctrl
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
-        __ctrl.ID = "hidDialyserCode"
-
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control85
-        Return __ctrl
-    End Function
-
-    Public Sub __DataBinding__control85(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim __ctrl As System.Web.UI.HtmlControls.HtmlInputHidden = CType(sender, System.Web.UI.HtmlControls.HtmlInputHidden)
-        Dim container As System.Web.UI.WebControls.RepeaterItem = CType(__ctrl.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-
-        __ctrl.Value = System.Convert.ToString(container.DataItem("DT_CODE"), System.Globalization.CultureInfo.CurrentCulture)
-    End Sub
-
-    Private Function __BuildControl__control82() As Global.System.Web.UI.HtmlControls.HtmlTableCell
-        Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
-        __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
-
-        __parser = __ctrl
-        __ctrl.Align = "left"
-        __ctrl.NoWrap = True
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead")
-        Dim __ctrl83 As System.Web.UI.DataBoundLiteralControl
-        __ctrl83 = Me.__BuildControl__control83()
-        __parser.AddParsedSubObject(__ctrl83)
-        Dim __ctrl84 As System.Web.UI.HtmlControls.HtmlInputHidden
-        __ctrl84 = Me.__BuildControl__control84()
-        __parser.AddParsedSubObject(__ctrl84)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    "))
-        Dim __ctrl85 As System.Web.UI.HtmlControls.HtmlInputHidden
-        __ctrl85 = Me.__BuildControl__control85()
-        __parser.AddParsedSubObject(__ctrl85)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                "))
-        Return __ctrl
-    End Function
-
-    Private Function __BuildControl__control87() As Global.System.Web.UI.DataBoundLiteralControl
-        Dim __ctrl As New System.Web.UI.DataBoundLiteralControl(2, 1)
-        __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-        __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control87
-
-        Return __ctrl
-    End Function
-
-    Public Sub __DataBind__control87(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim __ctrl As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
-        Dim container As System.Web.UI.WebControls.RepeaterItem = CType(__ctrl.BindingContainer, System.Web.UI.WebControls.RepeaterItem)
-
-        __ctrl.SetDataBoundString(0, System.Convert.ToString(container.DataItem("DUC_DIALYSERID"), System.Globalization.CultureInfo.CurrentCulture))
-    End Sub
-
 
 End Class
 End Namespace

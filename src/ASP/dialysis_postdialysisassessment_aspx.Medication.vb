@@ -11,252 +11,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     Inherits Global.Dialysis_PostDialysisAssessment
 
     <DebuggerNonUserCode()>
-    Private Function __BuildControltxtDilysisEndDoctor() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtDilysisEndDoctor = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtDilysisEndDoctor"
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left:2px; margin-top: 5px;")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControlhidDialysisEndDoctor() As HtmlInputHidden
-        Dim result As HtmlInputHidden
-        Dim ctrl As HtmlInputHidden = New HtmlInputHidden()
-        hidDialysisEndDoctor = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
-        ctrl.ID = "hidDialysisEndDoctor"
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtPreUrea() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtPreUrea = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtPreUrea"
-        ctrl.MaxLength = 11
-        CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 8, 2)")
-        CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 96px; margin-top: 5px; text-align: right;")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtPostUrea() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtPostUrea = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtPostUrea"
-        ctrl.MaxLength = 11
-        CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 8, 2)")
-        CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 90.5px; margin-top: 5px; text-align: right;")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtTemp() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtTemp = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.MaxLength = 7
-        CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 4, 2)")
-        CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
-        ctrl.ID = "txtTemp"
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; text-align: right; margin-left: 77px; margin-top: 5px;")
-        CType(ctrl, IAttributeAccessor).SetAttribute("title", "TempRature")
-        CType(ctrl, IAttributeAccessor).SetAttribute("class", "textBotomMargine")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControllblTemp() As HtmlGenericControl
-        Dim result As HtmlGenericControl
-        Dim ctrl As HtmlGenericControl = New HtmlGenericControl("label")
-        lblTemp = ctrl
-        ctrl.TemplateControl = Me
-        ctrl.ID = "lblTemp"
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "")
-        Dim parser As IParserAccessor = ctrl
-        parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtPulse() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtPulse = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtPulse"
-        ctrl.MaxLength = 4
-        CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,0)")
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 115px; text-align: right;")
-        CType(ctrl, IAttributeAccessor).SetAttribute("title", "Pulse")
-        CType(ctrl, IAttributeAccessor).SetAttribute("class", "textBotomMargine")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtRespiration() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtRespiration = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtRespiration"
-        ctrl.MaxLength = 4
-        CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,0)")
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; text-align: right; margin-left: 83px;")
-        CType(ctrl, IAttributeAccessor).SetAttribute("title", "Respiration")
-        CType(ctrl, IAttributeAccessor).SetAttribute("class", "textBotomMargine")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtuftaken() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtuftaken = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtuftaken"
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 92px; text-align: left; /* margin-top: 5px; */")
-        ctrl.MaxLength = 100
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtdialreprocessedby() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtdialreprocessedby = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtdialreprocessedby"
-        ctrl.MaxLength = 20
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 15px; margin-top: 5px;")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtbleedloss() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtbleedloss = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtbleedloss"
-        ctrl.MaxLength = 20
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 33px; text-align: right; margin-top: 5px;")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtepo() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtepo = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtepo"
-        ctrl.MaxLength = 11
-        CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 8, 2)")
-        CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; /* margin-left: 34%; */margin-left: 119px; margin-top: 5px; text-align: right;")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtCathDrBy() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtCathDrBy = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtCathDrBy"
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-top: 5px; margin-left: -1px;")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControlhidCatheter() As HtmlInputHidden
-        Dim result As HtmlInputHidden
-        Dim ctrl As HtmlInputHidden = New HtmlInputHidden()
-        hidCatheter = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
-        ctrl.ID = "hidCatheter"
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtUrrRatio() As HtmlInputText
-        Dim result As HtmlInputText
-        Dim ctrl As HtmlInputText = New HtmlInputText()
-        txtUrrRatio = ctrl
-        ctrl.TemplateControl = Me
-        CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
-        ctrl.ID = "txtUrrRatio"
-        CType(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-top: 4px; margin-left: 6px; text-align: right;")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtBloodTransfDetails() As HtmlTextArea
-        Dim result As HtmlTextArea
-        Dim ctrl As HtmlTextArea = New HtmlTextArea()
-        txtBloodTransfDetails = ctrl
-        ctrl.TemplateControl = Me
-        ctrl.ID = "txtBloodTransfDetails"
-        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "2000")
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "height: 70px; width: 68%;")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
-    Private Function __BuildControltxtUrineOutPutDetails() As HtmlTextArea
-        Dim result As HtmlTextArea
-        Dim ctrl As HtmlTextArea = New HtmlTextArea()
-        txtUrineOutPutDetails = ctrl
-        ctrl.TemplateControl = Me
-        ctrl.ID = "txtUrineOutPutDetails"
-        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "2000")
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "height: 70px; width: 68%;")
-        result = ctrl
-        Return result
-    End Function
-
-    <DebuggerNonUserCode()>
     Private Function __BuildControlbtnRpeaterFill() As HtmlInputButton
         Dim result As HtmlInputButton
         Dim ctrl As HtmlInputButton = New HtmlInputButton()
@@ -499,5 +253,482 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         container = CType(target.BindingContainer, RepeaterItem)
         target.SetDataBoundString(0, HttpUtility.HtmlEncode(Convert.ToString(container.DataItem("User"), CultureInfo.CurrentCulture)))
     End Sub
+
+    '''<summary>
+    '''__BuildControl__control30 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control30() As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
+        ctrl1.Align = "left"
+        ctrl1.NoWrap = true
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead ")
+        Dim ctrl2 As Global.System.Web.UI.DataBoundLiteralControl
+        ctrl2 = Me.__BuildControl__control31
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(ctrl2)
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control33 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control33() As Global.System.Web.UI.WebControls.ImageButton
+        Dim ctrl As Global.System.Web.UI.WebControls.ImageButton
+        Dim ctrl1 As Global.System.Web.UI.WebControls.ImageButton
+        ctrl1 = New Global.System.Web.UI.WebControls.ImageButton
+        ctrl1.ApplyStyleSheetSkin(Me)
+        ctrl1.ID = "DietListingimgDelete"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("title", "Clear")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("Style", "padding: 0px; cursor: pointer;")
+        ctrl1.CssClass = "NewButton close"
+        ctrl1.ImageUrl = "../Img/Clear.png"
+        ctrl1.ToolTip = "Delete Row"
+        ctrl1.CommandName = "Deleterow"
+        AddHandler ctrl1.DataBinding, AddressOf Me.__DataBinding__control33
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    Public Sub __DataBinding__control33(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+        Dim target As Global.System.Web.UI.WebControls.ImageButton
+        target = CType(sender,Global.System.Web.UI.WebControls.ImageButton)
+        Dim Container As Global.System.Web.UI.WebControls.RepeaterItem
+        Container = CType(target.BindingContainer,Global.System.Web.UI.WebControls.RepeaterItem)
+        CType(target,Global.System.Web.UI.IAttributeAccessor).SetAttribute("data-slno", Global.System.Convert.ToString(Container.DataItem("DMN_SLNO"),Global.System.Globalization.CultureInfo.CurrentCulture))
+        target.CommandArgument = Global.System.Convert.ToString(Container.DataItem("DMN_SLNO"),Global.System.Globalization.CultureInfo.CurrentCulture)
+    End Sub
+
+    '''<summary>
+    '''__BuildControl__control32 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control32() As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
+        ctrl1.Align = "left"
+        ctrl1.NoWrap = true
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead ")
+        Dim ctrl2 As Global.System.Web.UI.WebControls.ImageButton
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
+        ctrl2 = Me.__BuildControl__control33
+        parser.AddParsedSubObject(ctrl2)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control35 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control35() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hdnMediName"
+        AddHandler ctrl1.DataBinding, AddressOf Me.__DataBinding__control35
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    Public Sub __DataBinding__control35(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+        Dim target As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        target = CType(sender,Global.System.Web.UI.HtmlControls.HtmlInputHidden)
+        Dim Container As Global.System.Web.UI.WebControls.RepeaterItem
+        Container = CType(target.BindingContainer,Global.System.Web.UI.WebControls.RepeaterItem)
+        target.Value = Global.System.Convert.ToString(Container.DataItem("ITC_DESC"),Global.System.Globalization.CultureInfo.CurrentCulture)
+    End Sub
+
+    '''<summary>
+    '''__BuildControl__control34 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control34() As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
+        Dim ctrl2 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
+        ctrl2 = Me.__BuildControl__control35
+        parser.AddParsedSubObject(ctrl2)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Sub __BuildControl__control17(ByVal __ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCellCollection)
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl = Me.__BuildControl__control18
+        __ctrl.Add(ctrl)
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl1 = Me.__BuildControl__control20
+        __ctrl.Add(ctrl1)
+        Dim ctrl2 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl2 = Me.__BuildControl__control22
+        __ctrl.Add(ctrl2)
+        Dim ctrl3 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl3 = Me.__BuildControl__control24
+        __ctrl.Add(ctrl3)
+        Dim ctrl4 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl4 = Me.__BuildControl__control30
+        __ctrl.Add(ctrl4)
+        Dim ctrl5 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl5 = Me.__BuildControl__control32
+        __ctrl.Add(ctrl5)
+        Dim ctrl6 As Global.System.Web.UI.HtmlControls.HtmlTableCell
+        ctrl6 = Me.__BuildControl__control34
+        __ctrl.Add(ctrl6)
+    End Sub
+
+    '''<summary>
+    '''__BuildControl__control16 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control16() As Global.System.Web.UI.HtmlControls.HtmlTableRow
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableRow
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableRow
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableRow
+        ctrl1.TemplateControl = Me
+        ctrl1.ID = "trvital"
+        Me.__BuildControl__control17(ctrl1.Cells)
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Sub __BuildControl__control15(ByVal __ctrl As Global.System.Web.UI.Control)
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableRow
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                    "))
+        ctrl = Me.__BuildControl__control16
+        parser.AddParsedSubObject(ctrl)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                "))
+    End Sub
+
+    '''<summary>
+    '''__BuildControl__control37 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control37() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFootItemSlno"
+        ctrl1.Value = ""
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control38 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control38() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFooterSerialNo"
+        ctrl1.Value = "NIL"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control39 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control39() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFooterItemCancel"
+        ctrl1.Value = "I"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control40 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control40() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFooterDietOrder"
+        ctrl1.Value = ""
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control41 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control41() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl1.ID = "txtMedDesc"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 75%")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control42 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control42() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFooterMedDesc"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control43 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control43() As Global.System.Web.UI.WebControls.Label
+        Dim ctrl As Global.System.Web.UI.WebControls.Label
+        Dim ctrl1 As Global.System.Web.UI.WebControls.Label
+        ctrl1 = New Global.System.Web.UI.WebControls.Label
+        ctrl1.TemplateControl = Me
+        ctrl1.ApplyStyleSheetSkin(Me)
+        ctrl1.ID = "lblMedCode"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control44 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control44() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidFooterMedCode"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control45 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control45() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        ctrl1.ID = "txtRemarks"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 80%")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control46 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control46() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl1.ID = "hidfooterRemarks"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control47 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control47() As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "checkbox")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "chkGivenItem")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "margin-left: 8px;")
+        ctrl1.ID = "ChkGivenFooter"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control48 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control48() As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+        ctrl1.TemplateControl = Me
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "display: none; margin-left: 8px; margin-bottom: 3px")
+        ctrl1.ID = "txtDate"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControl__control49 control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControl__control49() As Global.System.Web.UI.WebControls.ImageButton
+        Dim ctrl As Global.System.Web.UI.WebControls.ImageButton
+        Dim ctrl1 As Global.System.Web.UI.WebControls.ImageButton
+        ctrl1 = New Global.System.Web.UI.WebControls.ImageButton
+        ctrl1.TemplateControl = Me
+        ctrl1.ApplyStyleSheetSkin(Me)
+        ctrl1.ImageUrl = "../img/checkmark.png"
+        CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("Style", "padding: 0px; margin-top: 0px; margin-left: -25px;")
+        ctrl1.CommandName = "AddRow"
+        ctrl1.CssClass = "NewButton"
+        ctrl1.ID = "DietListingImagebtnAdd"
+        ctrl1.ToolTip = "Add Item"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Sub __BuildControl__control36(ByVal __ctrl As Global.System.Web.UI.Control)
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl2 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl3 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl4 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl5 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl6 As Global.System.Web.UI.WebControls.Label
+        Dim ctrl7 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl8 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl9 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl10 As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+        Dim ctrl11 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim ctrl12 As Global.System.Web.UI.WebControls.ImageButton
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(50737, 314, true))
+        ctrl = Me.__BuildControl__control37
+        parser.AddParsedSubObject(ctrl)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl1 = Me.__BuildControl__control38
+        parser.AddParsedSubObject(ctrl1)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl2 = Me.__BuildControl__control39
+        parser.AddParsedSubObject(ctrl2)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl3 = Me.__BuildControl__control40
+        parser.AddParsedSubObject(ctrl3)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td>" & vbCrLf & "                                                                "))
+        ctrl4 = Me.__BuildControl__control41
+        parser.AddParsedSubObject(ctrl4)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl5 = Me.__BuildControl__control42
+        parser.AddParsedSubObject(ctrl5)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl6 = Me.__BuildControl__control43
+        parser.AddParsedSubObject(ctrl6)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl7 = Me.__BuildControl__control44
+        parser.AddParsedSubObject(ctrl7)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td>" & vbCrLf & "                                                                "))
+        ctrl8 = Me.__BuildControl__control45
+        parser.AddParsedSubObject(ctrl8)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl9 = Me.__BuildControl__control46
+        parser.AddParsedSubObject(ctrl9)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td>" & vbCrLf & "                                                                "))
+        ctrl10 = Me.__BuildControl__control47
+        parser.AddParsedSubObject(ctrl10)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
+        ctrl11 = Me.__BuildControl__control48
+        parser.AddParsedSubObject(ctrl11)
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(51051, 352, true))
+        ctrl12 = Me.__BuildControl__control49
+        parser.AddParsedSubObject(ctrl12)
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(51403, 301, true))
+    End Sub
+
+    '''<summary>
+    '''__BuildControlRepMedication control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControlRepMedication() As Global.System.Web.UI.WebControls.Repeater
+        Dim ctrl As Global.System.Web.UI.WebControls.Repeater
+        Dim ctrl1 As Global.System.Web.UI.WebControls.Repeater
+        ctrl1 = New Global.System.Web.UI.WebControls.Repeater
+        Me.RepMedication = ctrl1
+        ctrl1.TemplateControl = Me
+        ctrl1.HeaderTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control14)
+        ctrl1.ItemTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control15)
+        ctrl1.FooterTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control36)
+        ctrl1.ID = "RepMedication"
+        ctrl = ctrl1
+        Return ctrl
+    End Function
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Sub __BuildControl__control13(ByVal __ctrl As Global.System.Web.UI.Control)
+        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputButton
+        Dim ctrl1 As Global.System.Web.UI.WebControls.Repeater
+        Dim parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                            "))
+        ctrl = Me.__BuildControlbtnRpeaterFill
+        parser.AddParsedSubObject(ctrl)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                            "))
+        ctrl1 = Me.__BuildControlRepMedication
+        parser.AddParsedSubObject(ctrl1)
+        parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                        "))
+    End Sub
+
+    '''<summary>
+    '''__BuildControlupdRepeater control.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Function __BuildControlupdRepeater() As Global.System.Web.UI.UpdatePanel
+        Dim ctrl As Global.System.Web.UI.UpdatePanel
+        Dim ctrl1 As Global.System.Web.UI.UpdatePanel
+        ctrl1 = New Global.System.Web.UI.UpdatePanel
+        Me.updRepeater = ctrl1
+        ctrl1.TemplateControl = Me
+        ctrl1.ContentTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control13)
+        ctrl1.ID = "updRepeater"
+        If TypeOf ctrl1 Is Global.System.Web.UI.IAttributeAccessor Then CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "overflow-x: auto; height: 20%;")
+        ctrl = ctrl1
+        Return ctrl
+    End Function
 End Class
 End Namespace

@@ -567,6 +567,427 @@ Namespace ASP
             Return ctrl
         End Function
 
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtDilysisEndDoctor() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtDilysisEndDoctor = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtDilysisEndDoctor"
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left:2px; margin-top: 5px;")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControlhidDialysisEndDoctor() As HtmlInputHidden
+            Dim result As HtmlInputHidden
+            Dim ctrl As HtmlInputHidden = New HtmlInputHidden()
+            hidDialysisEndDoctor = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl.ID = "hidDialysisEndDoctor"
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtPreUrea() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtPreUrea = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtPreUrea"
+            ctrl.MaxLength = 11
+            CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 8, 2)")
+            CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 96px; margin-top: 5px; text-align: right;")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtPostUrea() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtPostUrea = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtPostUrea"
+            ctrl.MaxLength = 11
+            CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 8, 2)")
+            CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 90.5px; margin-top: 5px; text-align: right;")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtTemp() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtTemp = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.MaxLength = 7
+            CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 4, 2)")
+            CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
+            ctrl.ID = "txtTemp"
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; text-align: right; margin-left: 77px; margin-top: 5px;")
+            CType(ctrl, IAttributeAccessor).SetAttribute("title", "TempRature")
+            CType(ctrl, IAttributeAccessor).SetAttribute("class", "textBotomMargine")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControllblTemp() As HtmlGenericControl
+            Dim result As HtmlGenericControl
+            Dim ctrl As HtmlGenericControl = New HtmlGenericControl("label")
+            lblTemp = ctrl
+            ctrl.TemplateControl = Me
+            ctrl.ID = "lblTemp"
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "")
+            Dim parser As IParserAccessor = ctrl
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtPulse() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtPulse = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtPulse"
+            ctrl.MaxLength = 4
+            CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,0)")
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 115px; text-align: right;")
+            CType(ctrl, IAttributeAccessor).SetAttribute("title", "Pulse")
+            CType(ctrl, IAttributeAccessor).SetAttribute("class", "textBotomMargine")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtRespiration() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtRespiration = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtRespiration"
+            ctrl.MaxLength = 4
+            CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,0)")
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; text-align: right; margin-left: 83px;")
+            CType(ctrl, IAttributeAccessor).SetAttribute("title", "Respiration")
+            CType(ctrl, IAttributeAccessor).SetAttribute("class", "textBotomMargine")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtuftaken() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtuftaken = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtuftaken"
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 92px; text-align: left; /* margin-top: 5px; */")
+            ctrl.MaxLength = 100
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtdialreprocessedby() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtdialreprocessedby = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtdialreprocessedby"
+            ctrl.MaxLength = 20
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 15px; margin-top: 5px;")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtbleedloss() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtbleedloss = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtbleedloss"
+            ctrl.MaxLength = 20
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 33px; text-align: right; margin-top: 5px;")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtepo() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtepo = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtepo"
+            ctrl.MaxLength = 11
+            CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 8, 2)")
+            CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; /* margin-left: 34%; */margin-left: 119px; margin-top: 5px; text-align: right;")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtCathDrBy() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtCathDrBy = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtCathDrBy"
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-top: 5px; margin-left: -1px;")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControlhidCatheter() As HtmlInputHidden
+            Dim result As HtmlInputHidden
+            Dim ctrl As HtmlInputHidden = New HtmlInputHidden()
+            hidCatheter = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl.ID = "hidCatheter"
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtUrrRatio() As HtmlInputText
+            Dim result As HtmlInputText
+            Dim ctrl As HtmlInputText = New HtmlInputText()
+            txtUrrRatio = ctrl
+            ctrl.TemplateControl = Me
+            CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.ID = "txtUrrRatio"
+            CType(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-top: 4px; margin-left: 6px; text-align: right;")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtBloodTransfDetails() As HtmlTextArea
+            Dim result As HtmlTextArea
+            Dim ctrl As HtmlTextArea = New HtmlTextArea()
+            txtBloodTransfDetails = ctrl
+            ctrl.TemplateControl = Me
+            ctrl.ID = "txtBloodTransfDetails"
+            CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "2000")
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "height: 70px; width: 68%;")
+            result = ctrl
+            Return result
+        End Function
+
+        <DebuggerNonUserCode()>
+        Private Function __BuildControltxtUrineOutPutDetails() As HtmlTextArea
+            Dim result As HtmlTextArea
+            Dim ctrl As HtmlTextArea = New HtmlTextArea()
+            txtUrineOutPutDetails = ctrl
+            ctrl.TemplateControl = Me
+            ctrl.ID = "txtUrineOutPutDetails"
+            CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "2000")
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "height: 70px; width: 68%;")
+            result = ctrl
+            Return result
+        End Function
+
+        '''<summary>
+        '''__BuildControl__control50 control.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Private Function __BuildControl__control50() As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
+            ctrl1 = New Global.System.Web.UI.WebControls.ListItem
+            ctrl1.Value = "NON"
+            ctrl1.Text = "None"
+            ctrl = ctrl1
+            Return ctrl
+        End Function
+
+        '''<summary>
+        '''__BuildControl__control51 control.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Private Function __BuildControl__control51() As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
+            ctrl1 = New Global.System.Web.UI.WebControls.ListItem
+            ctrl1.Value = "CGH"
+            ctrl1.Text = "Can go home"
+            ctrl = ctrl1
+            Return ctrl
+        End Function
+
+        '''<summary>
+        '''__BuildControl__control52 control.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Private Function __BuildControl__control52() As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
+            ctrl1 = New Global.System.Web.UI.WebControls.ListItem
+            ctrl1.Value = "ADN"
+            ctrl1.Text = "Admission"
+            ctrl = ctrl1
+            Return ctrl
+        End Function
+
+        '''<summary>
+        '''__BuildControl__control53 control.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Private Function __BuildControl__control53() As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
+            ctrl1 = New Global.System.Web.UI.WebControls.ListItem
+            ctrl1.Value = "REO"
+            ctrl1.Text = "Refer to emergency for observetion"
+            ctrl = ctrl1
+            Return ctrl
+        End Function
+
+        '''<summary>
+        '''__BuildControl__control54 control.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Private Function __BuildControl__control54() As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
+            ctrl1 = New Global.System.Web.UI.WebControls.ListItem
+            ctrl1.Value = "RPN"
+            ctrl1.Text = "Report to physican/nephorologist"
+            ctrl = ctrl1
+            Return ctrl
+        End Function
+
+        '''<summary>
+        '''__BuildControlcmbFinStatus control.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Private Function __BuildControlcmbFinStatus() As Global.System.Web.UI.HtmlControls.HtmlSelect
+            Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlSelect
+            Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlSelect
+            ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlSelect
+            Me.cmbFinStatus = ctrl1
+            ctrl1.TemplateControl = Me
+            ctrl1.ID = "cmbFinStatus"
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 98%; height: 22px; margin-left: 2px;")
+            Dim ctrl2 As Global.System.Web.UI.WebControls.ListItem
+            ctrl2 = Me.__BuildControl__control50
+            Dim ctrl3 As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl4 As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl5 As Global.System.Web.UI.WebControls.ListItem
+            Dim ctrl6 As Global.System.Web.UI.WebControls.ListItem
+            Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+            parser.AddParsedSubObject(ctrl2)
+            ctrl3 = Me.__BuildControl__control51
+            parser.AddParsedSubObject(ctrl3)
+            ctrl4 = Me.__BuildControl__control52
+            parser.AddParsedSubObject(ctrl4)
+            ctrl5 = Me.__BuildControl__control53
+            parser.AddParsedSubObject(ctrl5)
+            ctrl6 = Me.__BuildControl__control54
+            parser.AddParsedSubObject(ctrl6)
+            ctrl = ctrl1
+            Return ctrl
+        End Function
+
+        '''<summary>
+        '''__BuildControltxtNextDialDate control.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Private Function __BuildControltxtNextDialDate() As Global.System.Web.UI.HtmlControls.HtmlInputText
+            Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+            Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+            ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+            Me.txtNextDialDate = ctrl1
+            ctrl1.TemplateControl = Me
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+            ctrl1.Disabled = true
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "input_txt")
+            ctrl1.ID = "txtNextDialDate"
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 57px; margin-left: 2px;")
+            ctrl = ctrl1
+            Return ctrl
+        End Function
+
+        '''<summary>
+        '''__BuildControltxtSession control.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Private Function __BuildControltxtSession() As Global.System.Web.UI.HtmlControls.HtmlInputText
+            Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
+            Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
+            ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
+            Me.txtSession = ctrl1
+            ctrl1.TemplateControl = Me
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
+            ctrl1.ID = "txtSession"
+            ctrl1.Disabled = true
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "clstext")
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 58px;")
+            ctrl = ctrl1
+            Return ctrl
+        End Function
+
+        '''<summary>
+        '''__BuildControlhidSession control.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Private Function __BuildControlhidSession() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+            Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+            Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
+            ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
+            Me.hidSession = ctrl1
+            ctrl1.TemplateControl = Me
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl1.Value = ""
+            ctrl1.ID = "hidSession"
+            ctrl = ctrl1
+            Return ctrl
+        End Function
+
+        '''<summary>
+        '''__BuildControlbtnNewSchedule control.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Private Function __BuildControlbtnNewSchedule() As Global.System.Web.UI.HtmlControls.HtmlInputButton
+            Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputButton
+            Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputButton
+            ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputButton
+            Me.btnNewSchedule = ctrl1
+            ctrl1.TemplateControl = Me
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "button")
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "NewButton")
+            ctrl1.ID = "btnNewSchedule"
+            CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "display: none;")
+            ctrl1.Value = "Create Schedule"
+            ctrl = ctrl1
+            Return ctrl
+        End Function
     End Class
 
 End Namespace
