@@ -10,14 +10,12 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control56() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl1.ID = "hidDUSlno"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -25,7 +23,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control57() As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
         ctrl1.TemplateControl = Me
@@ -34,8 +31,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "Mandatory")
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 127px; margin-top: 2px; text-align: left")
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -43,14 +39,12 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control58() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl1.ID = "hidDialyserBrand"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -58,7 +52,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control59() As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
         ctrl1.TemplateControl = Me
@@ -67,17 +60,13 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "Mandatory")
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 127px; margin-top: 2px; text-align: left")
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     Private Function __BuildControl__control60() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         __ctrl.ID = "hidDialyserType"
@@ -86,11 +75,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control61() As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputText
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
         __ctrl.ID = "txtDyliserId"
@@ -103,11 +89,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control62() As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputText
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
         __ctrl.MaxLength = 2
@@ -121,11 +104,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control63() As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputText
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
         __ctrl.MaxLength = 5
@@ -140,11 +120,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control64() As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputText
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
         __ctrl.MaxLength = 5
@@ -160,11 +137,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control65() As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputText
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
 
@@ -178,11 +152,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control66() As Global.System.Web.UI.WebControls.ImageButton
         Dim __ctrl As Global.System.Web.UI.WebControls.ImageButton
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.WebControls.ImageButton
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         __ctrl.ApplyStyleSheetSkin(Me)
         __ctrl.ID = "imgSave"
@@ -196,11 +167,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control67() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         __ctrl.ID = "hidRemoved"
@@ -209,11 +177,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control68() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         __ctrl.ID = "HidSaved"
@@ -222,11 +187,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control69() As Global.System.Web.UI.WebControls.ImageButton
         Dim __ctrl As Global.System.Web.UI.WebControls.ImageButton
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.WebControls.ImageButton
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         __ctrl.ApplyStyleSheetSkin(Me)
         __ctrl.ID = "ImageButton2"
@@ -240,11 +202,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control70() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-        __parser = __ctrl
         __ctrl.TemplateControl = Me
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         __ctrl.ID = "hidSlno"

@@ -21,11 +21,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control76() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-        __parser = __ctrl
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         __ctrl.ID = "hidSerialNo"
 
@@ -42,11 +39,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control77() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-        __parser = __ctrl
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         __ctrl.ID = "hidSlno"
 
@@ -104,11 +98,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control80() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-        __parser = __ctrl
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         __ctrl.ID = "hidDialyserBrandName"
 
@@ -125,11 +116,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control81() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-        __parser = __ctrl
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         __ctrl.ID = "hidDialyserBrandCode"
 
@@ -187,11 +175,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control84() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-        __parser = __ctrl
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         __ctrl.ID = "hidDialyser"
 
@@ -208,11 +193,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control85() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim __ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim __parser As Global.System.Web.UI.IParserAccessor
-
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-        __parser = __ctrl
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         __ctrl.ID = "hidDialyserCode"
 

@@ -12,15 +12,13 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControlbtnRpeaterFill() As HtmlInputButton
-        Dim result As HtmlInputButton
         Dim ctrl As HtmlInputButton = New HtmlInputButton()
         btnRpeaterFill = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "button")
         ctrl.ID = "btnRpeaterFill"
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "display: none")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()>
@@ -31,13 +29,11 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control19() As DataBoundLiteralControl
-        Dim result As DataBoundLiteralControl
         Dim ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
         ctrl.SetStaticString(0, vbCrLf & "                                                            ")
         ctrl.SetStaticString(1, vbCrLf & "                                                        ")
         AddHandler ctrl.DataBinding, AddressOf __DataBind__control19
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     Public Sub __DataBind__control19(ByVal sender As Object, ByVal e As EventArgs)
@@ -49,7 +45,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control18() As HtmlTableCell
-        Dim result As HtmlTableCell
         Dim ctrl As HtmlTableCell = New HtmlTableCell("td")
         ctrl.Align = "center"
         ctrl.NoWrap = True
@@ -57,19 +52,16 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         Dim literal As DataBoundLiteralControl = __BuildControl__control19()
         Dim parser As IParserAccessor = ctrl
         parser.AddParsedSubObject(literal)
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control21() As DataBoundLiteralControl
-        Dim result As DataBoundLiteralControl
         Dim ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
         ctrl.SetStaticString(0, vbCrLf & "                                                            ")
         ctrl.SetStaticString(1, vbCrLf & "                                                        ")
         AddHandler ctrl.DataBinding, AddressOf __DataBind__control21
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     Public Sub __DataBind__control21(ByVal sender As Object, ByVal e As EventArgs)
@@ -81,7 +73,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control20() As HtmlTableCell
-        Dim result As HtmlTableCell
         Dim ctrl As HtmlTableCell = New HtmlTableCell("td")
         ctrl.Align = "left"
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "")
@@ -89,19 +80,16 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         Dim literal As DataBoundLiteralControl = __BuildControl__control21()
         Dim parser As IParserAccessor = ctrl
         parser.AddParsedSubObject(literal)
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control23() As DataBoundLiteralControl
-        Dim result As DataBoundLiteralControl
         Dim ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
         ctrl.SetStaticString(0, vbCrLf & "                                                            ")
         ctrl.SetStaticString(1, vbCrLf & "                                                        ")
         AddHandler ctrl.DataBinding, AddressOf __DataBind__control23
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     Public Sub __DataBind__control23(ByVal sender As Object, ByVal e As EventArgs)
@@ -113,27 +101,23 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control22() As HtmlTableCell
-        Dim result As HtmlTableCell
         Dim ctrl As HtmlTableCell = New HtmlTableCell("td")
         ctrl.Align = "left"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "TableHead ")
         Dim literal As DataBoundLiteralControl = __BuildControl__control23()
         Dim parser As IParserAccessor = ctrl
         parser.AddParsedSubObject(literal)
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control25() As CheckBox
-        Dim result As CheckBox
         Dim ctrl As CheckBox = New CheckBox()
         ctrl.ApplyStyleSheetSkin(Me)
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "chkGivenItem")
         ctrl.ID = "ChkGiven"
         AddHandler ctrl.DataBinding, AddressOf __DataBinding__control25
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     Public Sub __DataBinding__control25(ByVal sender As Object, ByVal e As EventArgs)
@@ -145,34 +129,28 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control26() As HtmlInputText
-        Dim result As HtmlInputText
         Dim ctrl As HtmlInputText = New HtmlInputText()
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
         ctrl.ID = "txtDate"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "txtTime")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "display: none;")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control27() As HiddenField
-        Dim result As HiddenField
         Dim ctrl As HiddenField = New HiddenField()
         ctrl.ID = "hidChkedTrue"
         ctrl.Value = "F"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control28() As HiddenField
-        Dim result As HiddenField
         Dim ctrl As HiddenField = New HiddenField()
         ctrl.ID = "hidSlno"
         AddHandler ctrl.DataBinding, AddressOf __DataBinding__control28
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     Public Sub __DataBinding__control28(ByVal sender As Object, ByVal e As EventArgs)
@@ -184,15 +162,13 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control29() As Label
-        Dim result As Label
         Dim ctrl As Label = New Label()
         ctrl.ApplyStyleSheetSkin(Me)
         ctrl.ID = "lblGvTime"
         Dim parser As IParserAccessor = ctrl
         parser.AddParsedSubObject(New LiteralControl(">"))
         AddHandler ctrl.DataBinding, AddressOf __DataBinding__control29
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     Public Sub __DataBinding__control29(ByVal sender As Object, ByVal e As EventArgs)
@@ -205,7 +181,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control24() As HtmlTableCell
-        Dim result As HtmlTableCell
         Dim ctrl As HtmlTableCell = New HtmlTableCell("td")
         ctrl.Align = "center"
         ctrl.NoWrap = True
@@ -232,19 +207,16 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         timeLabel = __BuildControl__control29()
         parser.AddParsedSubObject(timeLabel)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                        "))
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control31() As DataBoundLiteralControl
-        Dim result As DataBoundLiteralControl
         Dim ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
         ctrl.SetStaticString(0, vbCrLf & "                                                            ")
         ctrl.SetStaticString(1, vbCrLf & "                                                        ")
         AddHandler ctrl.DataBinding, AddressOf __DataBind__control31
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     Public Sub __DataBind__control31(ByVal sender As Object, ByVal e As EventArgs)
@@ -259,7 +231,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control30() As Global.System.Web.UI.HtmlControls.HtmlTableCell
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
         ctrl1.Align = "left"
@@ -269,8 +240,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         ctrl2 = Me.__BuildControl__control31
         Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
         parser.AddParsedSubObject(ctrl2)
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -278,7 +248,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control33() As Global.System.Web.UI.WebControls.ImageButton
-        Dim ctrl As Global.System.Web.UI.WebControls.ImageButton
         Dim ctrl1 As Global.System.Web.UI.WebControls.ImageButton
         ctrl1 = New Global.System.Web.UI.WebControls.ImageButton
         ctrl1.ApplyStyleSheetSkin(Me)
@@ -290,8 +259,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         ctrl1.ToolTip = "Delete Row"
         ctrl1.CommandName = "Deleterow"
         AddHandler ctrl1.DataBinding, AddressOf Me.__DataBinding__control33
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     Public Sub __DataBinding__control33(ByVal sender As Object, ByVal e As Global.System.EventArgs)
@@ -308,7 +276,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control32() As Global.System.Web.UI.HtmlControls.HtmlTableCell
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
         ctrl1.Align = "left"
@@ -320,8 +287,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         ctrl2 = Me.__BuildControl__control33
         parser.AddParsedSubObject(ctrl2)
         parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -329,14 +295,12 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control35() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl1.ID = "hdnMediName"
         AddHandler ctrl1.DataBinding, AddressOf Me.__DataBinding__control35
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     Public Sub __DataBinding__control35(ByVal sender As Object, ByVal e As Global.System.EventArgs)
@@ -352,7 +316,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control34() As Global.System.Web.UI.HtmlControls.HtmlTableCell
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableCell
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
         Dim ctrl2 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
@@ -361,8 +324,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         ctrl2 = Me.__BuildControl__control35
         parser.AddParsedSubObject(ctrl2)
         parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
@@ -395,14 +357,12 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control16() As Global.System.Web.UI.HtmlControls.HtmlTableRow
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableRow
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableRow
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableRow
         ctrl1.TemplateControl = Me
         ctrl1.ID = "trvital"
         Me.__BuildControl__control17(ctrl1.Cells)
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
@@ -420,15 +380,13 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control37() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl1.ID = "hidFootItemSlno"
         ctrl1.Value = ""
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -436,15 +394,13 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control38() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl1.ID = "hidFooterSerialNo"
         ctrl1.Value = "NIL"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -452,15 +408,13 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control39() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl1.ID = "hidFooterItemCancel"
         ctrl1.Value = "I"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -468,15 +422,13 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control40() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl1.ID = "hidFooterDietOrder"
         ctrl1.Value = ""
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -484,15 +436,13 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control41() As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
         ctrl1.ID = "txtMedDesc"
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 75%")
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -500,14 +450,12 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control42() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl1.ID = "hidFooterMedDesc"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -515,14 +463,12 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control43() As Global.System.Web.UI.WebControls.Label
-        Dim ctrl As Global.System.Web.UI.WebControls.Label
         Dim ctrl1 As Global.System.Web.UI.WebControls.Label
         ctrl1 = New Global.System.Web.UI.WebControls.Label
         ctrl1.TemplateControl = Me
         ctrl1.ApplyStyleSheetSkin(Me)
         ctrl1.ID = "lblMedCode"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -530,14 +476,12 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control44() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl1.ID = "hidFooterMedCode"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -545,15 +489,13 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control45() As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
         ctrl1.ID = "txtRemarks"
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 80%")
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -561,14 +503,12 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control46() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl1.ID = "hidfooterRemarks"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -576,7 +516,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control47() As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
         ctrl1.TemplateControl = Me
@@ -584,8 +523,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "chkGivenItem")
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "margin-left: 8px;")
         ctrl1.ID = "ChkGivenFooter"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -593,15 +531,13 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control48() As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
         ctrl1.TemplateControl = Me
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "text")
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "display: none; margin-left: 8px; margin-bottom: 3px")
         ctrl1.ID = "txtDate"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     '''<summary>
@@ -609,7 +545,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control49() As Global.System.Web.UI.WebControls.ImageButton
-        Dim ctrl As Global.System.Web.UI.WebControls.ImageButton
         Dim ctrl1 As Global.System.Web.UI.WebControls.ImageButton
         ctrl1 = New Global.System.Web.UI.WebControls.ImageButton
         ctrl1.TemplateControl = Me
@@ -620,8 +555,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         ctrl1.CssClass = "NewButton"
         ctrl1.ID = "DietListingImagebtnAdd"
         ctrl1.ToolTip = "Add Item"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
@@ -687,7 +621,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControlRepMedication() As Global.System.Web.UI.WebControls.Repeater
-        Dim ctrl As Global.System.Web.UI.WebControls.Repeater
         Dim ctrl1 As Global.System.Web.UI.WebControls.Repeater
         ctrl1 = New Global.System.Web.UI.WebControls.Repeater
         Me.RepMedication = ctrl1
@@ -696,8 +629,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         ctrl1.ItemTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control15)
         ctrl1.FooterTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control36)
         ctrl1.ID = "RepMedication"
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
@@ -719,7 +651,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControlupdRepeater() As Global.System.Web.UI.UpdatePanel
-        Dim ctrl As Global.System.Web.UI.UpdatePanel
         Dim ctrl1 As Global.System.Web.UI.UpdatePanel
         ctrl1 = New Global.System.Web.UI.UpdatePanel
         Me.updRepeater = ctrl1
@@ -727,8 +658,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         ctrl1.ContentTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control13)
         ctrl1.ID = "updRepeater"
         If TypeOf ctrl1 Is Global.System.Web.UI.IAttributeAccessor Then CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "overflow-x: auto; height: 20%;")
-        ctrl = ctrl1
-        Return ctrl
+        Return ctrl1
     End Function
 End Class
 End Namespace

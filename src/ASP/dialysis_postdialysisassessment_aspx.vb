@@ -569,32 +569,27 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDilysisEndDoctor() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDilysisEndDoctor = ctrl
             ctrl.TemplateControl = Me
             CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
             ctrl.ID = "txtDilysisEndDoctor"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left:2px; margin-top: 5px;")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControlhidDialysisEndDoctor() As HtmlInputHidden
-            Dim result As HtmlInputHidden
             Dim ctrl As HtmlInputHidden = New HtmlInputHidden()
             hidDialysisEndDoctor = ctrl
             ctrl.TemplateControl = Me
             CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
             ctrl.ID = "hidDialysisEndDoctor"
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtPreUrea() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtPreUrea = ctrl
             ctrl.TemplateControl = Me
@@ -604,13 +599,11 @@ Namespace ASP
             CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 8, 2)")
             CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 96px; margin-top: 5px; text-align: right;")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtPostUrea() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtPostUrea = ctrl
             ctrl.TemplateControl = Me
@@ -620,13 +613,11 @@ Namespace ASP
             CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 8, 2)")
             CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 90.5px; margin-top: 5px; text-align: right;")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtTemp() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtTemp = ctrl
             ctrl.TemplateControl = Me
@@ -638,13 +629,11 @@ Namespace ASP
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; text-align: right; margin-left: 77px; margin-top: 5px;")
             CType(ctrl, IAttributeAccessor).SetAttribute("title", "TempRature")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "textBotomMargine")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControllblTemp() As HtmlGenericControl
-            Dim result As HtmlGenericControl
             Dim ctrl As HtmlGenericControl = New HtmlGenericControl("label")
             lblTemp = ctrl
             ctrl.TemplateControl = Me
@@ -652,13 +641,11 @@ Namespace ASP
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "")
             Dim parser As IParserAccessor = ctrl
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                        "))
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtPulse() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtPulse = ctrl
             ctrl.TemplateControl = Me
@@ -669,13 +656,11 @@ Namespace ASP
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 115px; text-align: right;")
             CType(ctrl, IAttributeAccessor).SetAttribute("title", "Pulse")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "textBotomMargine")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRespiration() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRespiration = ctrl
             ctrl.TemplateControl = Me
@@ -686,13 +671,11 @@ Namespace ASP
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; text-align: right; margin-left: 83px;")
             CType(ctrl, IAttributeAccessor).SetAttribute("title", "Respiration")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "textBotomMargine")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtuftaken() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtuftaken = ctrl
             ctrl.TemplateControl = Me
@@ -700,13 +683,11 @@ Namespace ASP
             ctrl.ID = "txtuftaken"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 92px; text-align: left; /* margin-top: 5px; */")
             ctrl.MaxLength = 100
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtdialreprocessedby() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtdialreprocessedby = ctrl
             ctrl.TemplateControl = Me
@@ -714,13 +695,11 @@ Namespace ASP
             ctrl.ID = "txtdialreprocessedby"
             ctrl.MaxLength = 20
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 15px; margin-top: 5px;")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtbleedloss() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtbleedloss = ctrl
             ctrl.TemplateControl = Me
@@ -728,13 +707,11 @@ Namespace ASP
             ctrl.ID = "txtbleedloss"
             ctrl.MaxLength = 20
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-left: 33px; text-align: right; margin-top: 5px;")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtepo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtepo = ctrl
             ctrl.TemplateControl = Me
@@ -744,38 +721,32 @@ Namespace ASP
             CType(ctrl, IAttributeAccessor).SetAttribute("onblur", "ValidateDecimal(this.id, 8, 2)")
             CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return validateFloatKeyPress(this,event,2)")
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; /* margin-left: 34%; */margin-left: 119px; margin-top: 5px; text-align: right;")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCathDrBy() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCathDrBy = ctrl
             ctrl.TemplateControl = Me
             CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
             ctrl.ID = "txtCathDrBy"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-top: 5px; margin-left: -1px;")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControlhidCatheter() As HtmlInputHidden
-            Dim result As HtmlInputHidden
             Dim ctrl As HtmlInputHidden = New HtmlInputHidden()
             hidCatheter = ctrl
             ctrl.TemplateControl = Me
             CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
             ctrl.ID = "hidCatheter"
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtUrrRatio() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtUrrRatio = ctrl
             ctrl.TemplateControl = Me
@@ -783,34 +754,29 @@ Namespace ASP
             ctrl.ID = "txtUrrRatio"
             CType(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 22%; margin-top: 4px; margin-left: 6px; text-align: right;")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtBloodTransfDetails() As HtmlTextArea
-            Dim result As HtmlTextArea
             Dim ctrl As HtmlTextArea = New HtmlTextArea()
             txtBloodTransfDetails = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "txtBloodTransfDetails"
             CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "2000")
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "height: 70px; width: 68%;")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtUrineOutPutDetails() As HtmlTextArea
-            Dim result As HtmlTextArea
             Dim ctrl As HtmlTextArea = New HtmlTextArea()
             txtUrineOutPutDetails = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "txtUrineOutPutDetails"
             CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "2000")
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "height: 70px; width: 68%;")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         '''<summary>
@@ -818,13 +784,11 @@ Namespace ASP
         '''</summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Function __BuildControl__control50() As Global.System.Web.UI.WebControls.ListItem
-            Dim ctrl As Global.System.Web.UI.WebControls.ListItem
             Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
             ctrl1 = New Global.System.Web.UI.WebControls.ListItem
             ctrl1.Value = "NON"
             ctrl1.Text = "None"
-            ctrl = ctrl1
-            Return ctrl
+            Return ctrl1
         End Function
 
         '''<summary>
@@ -832,13 +796,11 @@ Namespace ASP
         '''</summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Function __BuildControl__control51() As Global.System.Web.UI.WebControls.ListItem
-            Dim ctrl As Global.System.Web.UI.WebControls.ListItem
             Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
             ctrl1 = New Global.System.Web.UI.WebControls.ListItem
             ctrl1.Value = "CGH"
             ctrl1.Text = "Can go home"
-            ctrl = ctrl1
-            Return ctrl
+            Return ctrl1
         End Function
 
         '''<summary>
@@ -846,13 +808,11 @@ Namespace ASP
         '''</summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Function __BuildControl__control52() As Global.System.Web.UI.WebControls.ListItem
-            Dim ctrl As Global.System.Web.UI.WebControls.ListItem
             Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
             ctrl1 = New Global.System.Web.UI.WebControls.ListItem
             ctrl1.Value = "ADN"
             ctrl1.Text = "Admission"
-            ctrl = ctrl1
-            Return ctrl
+            Return ctrl1
         End Function
 
         '''<summary>
@@ -860,13 +820,11 @@ Namespace ASP
         '''</summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Function __BuildControl__control53() As Global.System.Web.UI.WebControls.ListItem
-            Dim ctrl As Global.System.Web.UI.WebControls.ListItem
             Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
             ctrl1 = New Global.System.Web.UI.WebControls.ListItem
             ctrl1.Value = "REO"
             ctrl1.Text = "Refer to emergency for observetion"
-            ctrl = ctrl1
-            Return ctrl
+            Return ctrl1
         End Function
 
         '''<summary>
@@ -874,13 +832,11 @@ Namespace ASP
         '''</summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Function __BuildControl__control54() As Global.System.Web.UI.WebControls.ListItem
-            Dim ctrl As Global.System.Web.UI.WebControls.ListItem
             Dim ctrl1 As Global.System.Web.UI.WebControls.ListItem
             ctrl1 = New Global.System.Web.UI.WebControls.ListItem
             ctrl1.Value = "RPN"
             ctrl1.Text = "Report to physican/nephorologist"
-            ctrl = ctrl1
-            Return ctrl
+            Return ctrl1
         End Function
 
         '''<summary>
@@ -888,7 +844,6 @@ Namespace ASP
         '''</summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Function __BuildControlcmbFinStatus() As Global.System.Web.UI.HtmlControls.HtmlSelect
-            Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlSelect
             Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlSelect
             ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlSelect
             Me.cmbFinStatus = ctrl1
@@ -911,8 +866,7 @@ Namespace ASP
             parser.AddParsedSubObject(ctrl5)
             ctrl6 = Me.__BuildControl__control54
             parser.AddParsedSubObject(ctrl6)
-            ctrl = ctrl1
-            Return ctrl
+            Return ctrl1
         End Function
 
         '''<summary>
@@ -920,7 +874,6 @@ Namespace ASP
         '''</summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Function __BuildControltxtNextDialDate() As Global.System.Web.UI.HtmlControls.HtmlInputText
-            Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
             Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
             ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
             Me.txtNextDialDate = ctrl1
@@ -930,8 +883,7 @@ Namespace ASP
             CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "input_txt")
             ctrl1.ID = "txtNextDialDate"
             CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 57px; margin-left: 2px;")
-            ctrl = ctrl1
-            Return ctrl
+            Return ctrl1
         End Function
 
         '''<summary>
@@ -939,7 +891,6 @@ Namespace ASP
         '''</summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Function __BuildControltxtSession() As Global.System.Web.UI.HtmlControls.HtmlInputText
-            Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputText
             Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputText
             ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputText
             Me.txtSession = ctrl1
@@ -949,8 +900,7 @@ Namespace ASP
             ctrl1.Disabled = true
             CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "clstext")
             CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 58px;")
-            ctrl = ctrl1
-            Return ctrl
+            Return ctrl1
         End Function
 
         '''<summary>
@@ -958,7 +908,6 @@ Namespace ASP
         '''</summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Function __BuildControlhidSession() As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-            Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputHidden
             Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
             ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputHidden
             Me.hidSession = ctrl1
@@ -966,8 +915,7 @@ Namespace ASP
             CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
             ctrl1.Value = ""
             ctrl1.ID = "hidSession"
-            ctrl = ctrl1
-            Return ctrl
+            Return ctrl1
         End Function
 
         '''<summary>
@@ -975,7 +923,6 @@ Namespace ASP
         '''</summary>
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Function __BuildControlbtnNewSchedule() As Global.System.Web.UI.HtmlControls.HtmlInputButton
-            Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputButton
             Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlInputButton
             ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlInputButton
             Me.btnNewSchedule = ctrl1
@@ -985,8 +932,7 @@ Namespace ASP
             ctrl1.ID = "btnNewSchedule"
             CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "display: none;")
             ctrl1.Value = "Create Schedule"
-            ctrl = ctrl1
-            Return ctrl
+            Return ctrl1
         End Function
     End Class
 
