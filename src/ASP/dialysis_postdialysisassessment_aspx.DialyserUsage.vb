@@ -13,7 +13,6 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     Private Sub __BuildControl__control73(ByVal __ctrl As HtmlTableCellCollection)
         Dim cell1 As HtmlTableCell = __BuildControl__control74()
         __ctrl.Add(cell1)
-        Dim cell10 As HtmlTableCell
         Dim cell2 As HtmlTableCell = __BuildControl__control78()
         __ctrl.Add(cell2)
         Dim cell3 As HtmlTableCell = __BuildControl__control82()
@@ -30,7 +29,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         __ctrl.Add(cell8)
         Dim cell9 As HtmlTableCell = __BuildControl__control102()
         __ctrl.Add(cell9)
-        cell10 = __BuildControl__control105()
+        Dim cell10 As HtmlTableCell = __BuildControl__control105()
         __ctrl.Add(cell10)
     End Sub
 

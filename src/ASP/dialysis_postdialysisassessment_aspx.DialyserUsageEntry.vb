@@ -217,35 +217,35 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         Dim __ctrl56 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl56 = Me.__BuildControl__control56()
         __parser.AddParsedSubObject(__ctrl56)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        <td width=""8%"" align=""left"" nowrap="""" class=""TableData2 FS11"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        </td>" & vbCrLf & "                                                        <td width=""8%"" align=""left"" nowrap="""" class=""TableData2 FS11"">" & vbCrLf & "                                                            "))
         Dim __ctrl57 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl57 = Me.__BuildControl__control57()
         __parser.AddParsedSubObject(__ctrl57)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
         Dim __ctrl58 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl58 = Me.__BuildControl__control58()
         __parser.AddParsedSubObject(__ctrl58)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        <td width=""8%"" align=""left"" nowrap="""" class=""TableData2 FS11"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        </td>" & vbCrLf & "                                                        <td width=""8%"" align=""left"" nowrap="""" class=""TableData2 FS11"">" & vbCrLf & "                                                            "))
         Dim __ctrl59 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl59 = Me.__BuildControl__control59()
         __parser.AddParsedSubObject(__ctrl59)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
         Dim __ctrl60 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl60 = Me.__BuildControl__control60()
         __parser.AddParsedSubObject(__ctrl60)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        <td width=""8%"" align=""left"" nowrap=""nowrap"" class=""TableData2 FS11"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        </td>" & vbCrLf & "                                                        <td width=""8%"" align=""left"" nowrap=""nowrap"" class=""TableData2 FS11"">" & vbCrLf & "                                                            "))
         Dim __ctrl61 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl61 = Me.__BuildControl__control61()
         __parser.AddParsedSubObject(__ctrl61)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        <td width=""8%"" align=""right"" nowrap=""nowrap"" class=""TableData2 FS11"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        </td>" & vbCrLf & "                                                        <td width=""8%"" align=""right"" nowrap=""nowrap"" class=""TableData2 FS11"">" & vbCrLf & "                                                            "))
         Dim __ctrl62 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl62 = Me.__BuildControl__control62()
         __parser.AddParsedSubObject(__ctrl62)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        <td width=""8%"" align=""right"" nowrap=""nowrap"" class=""TableData2 FS11"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        </td>" & vbCrLf & "                                                        <td width=""8%"" align=""right"" nowrap=""nowrap"" class=""TableData2 FS11"">" & vbCrLf & "                                                            "))
         Dim __ctrl63 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl63 = Me.__BuildControl__control63()
         __parser.AddParsedSubObject(__ctrl63)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        <td width=""8%"" align=""right"" nowrap=""nowrap"" class=""TableData2 FS11"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        </td>" & vbCrLf & "                                                        <td width=""8%"" align=""right"" nowrap=""nowrap"" class=""TableData2 FS11"">" & vbCrLf & "                                                            "))
         Dim __ctrl64 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl64 = Me.__BuildControl__control64()
         __parser.AddParsedSubObject(__ctrl64)
@@ -253,27 +253,27 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         Dim __ctrl65 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl65 = Me.__BuildControl__control65()
         __parser.AddParsedSubObject(__ctrl65)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        <td width=""8%"" align=""center"" nowrap=""nowrap"" class=""TableData FS11"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        </td>" & vbCrLf & "                                                        <td width=""8%"" align=""center"" nowrap=""nowrap"" class=""TableData FS11"">" & vbCrLf & "                                                            "))
         Dim __ctrl66 As System.Web.UI.WebControls.ImageButton
         __ctrl66 = Me.__BuildControl__control66()
         __parser.AddParsedSubObject(__ctrl66)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
         Dim __ctrl67 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl67 = Me.__BuildControl__control67()
         __parser.AddParsedSubObject(__ctrl67)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
         Dim __ctrl68 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl68 = Me.__BuildControl__control68()
         __parser.AddParsedSubObject(__ctrl68)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
         Dim __ctrl69 As System.Web.UI.WebControls.ImageButton
         __ctrl69 = Me.__BuildControl__control69()
         __parser.AddParsedSubObject(__ctrl69)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
         Dim __ctrl70 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl70 = Me.__BuildControl__control70()
         __parser.AddParsedSubObject(__ctrl70)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    </tr>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        </td>" & vbCrLf & "                                                    </tr>" & vbCrLf & "                                        "))
     End Sub
 
 End Class

@@ -4,8 +4,8 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
     Private Function __BuildControl__control75() As Global.System.Web.UI.DataBoundLiteralControl
         Dim __ctrl As New System.Web.UI.DataBoundLiteralControl(2, 1)
-        __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-        __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                    ")
 
         AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control75
 
@@ -71,18 +71,18 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         Dim __ctrl76 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl76 = Me.__BuildControl__control76()
         __parser.AddParsedSubObject(__ctrl76)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    "))
         Dim __ctrl77 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl77 = Me.__BuildControl__control77()
         __parser.AddParsedSubObject(__ctrl77)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                "))
         Return __ctrl
     End Function
 
     Private Function __BuildControl__control79() As Global.System.Web.UI.DataBoundLiteralControl
         Dim __ctrl As New System.Web.UI.DataBoundLiteralControl(2, 1)
-        __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-        __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                    ")
 
         AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control79
 
@@ -148,18 +148,18 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         Dim __ctrl80 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl80 = Me.__BuildControl__control80()
         __parser.AddParsedSubObject(__ctrl80)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    "))
         Dim __ctrl81 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl81 = Me.__BuildControl__control81()
         __parser.AddParsedSubObject(__ctrl81)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                "))
         Return __ctrl
     End Function
 
     Private Function __BuildControl__control83() As Global.System.Web.UI.DataBoundLiteralControl
         Dim __ctrl As New System.Web.UI.DataBoundLiteralControl(2, 1)
-        __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-        __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                    ")
 
         AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control83
 
@@ -225,18 +225,18 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         Dim __ctrl84 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl84 = Me.__BuildControl__control84()
         __parser.AddParsedSubObject(__ctrl84)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    "))
         Dim __ctrl85 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl85 = Me.__BuildControl__control85()
         __parser.AddParsedSubObject(__ctrl85)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                "))
         Return __ctrl
     End Function
 
     Private Function __BuildControl__control87() As Global.System.Web.UI.DataBoundLiteralControl
         Dim __ctrl As New System.Web.UI.DataBoundLiteralControl(2, 1)
-        __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
-        __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    ")
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                    ")
 
         AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control87
 
@@ -300,7 +300,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
         Dim __ctrl1 As System.Web.UI.DataBoundLiteralControl = __BuildControl__control87
         __parser.AddParsedSubObject(__ctrl1)
@@ -397,7 +397,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
         Dim __ctrl1 As System.Web.UI.DataBoundLiteralControl = __BuildControl__control90
         __parser.AddParsedSubObject(__ctrl1)
@@ -494,7 +494,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
         Dim __ctrl1 As System.Web.UI.DataBoundLiteralControl = __BuildControl__control93
         __parser.AddParsedSubObject(__ctrl1)
@@ -591,7 +591,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
         Dim __ctrl1 As System.Web.UI.DataBoundLiteralControl = __BuildControl__control96
         __parser.AddParsedSubObject(__ctrl1)
@@ -719,7 +719,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
         Dim __ctrl1 As System.Web.UI.DataBoundLiteralControl = __BuildControl__control99
         __parser.AddParsedSubObject(__ctrl1)
@@ -826,7 +826,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
         Dim __ctrl1 As System.Web.UI.DataBoundLiteralControl = __BuildControl__control103
         __parser.AddParsedSubObject(__ctrl1)
@@ -1003,7 +1003,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & _
                     "                                                    "))

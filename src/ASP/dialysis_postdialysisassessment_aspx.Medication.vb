@@ -238,7 +238,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead ")
         Dim ctrl2 As Global.System.Web.UI.DataBoundLiteralControl
         ctrl2 = Me.__BuildControl__control31
-        Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+        Dim parser As Global.System.Web.UI.IParserAccessor = ctrl1
         parser.AddParsedSubObject(ctrl2)
         Return ctrl1
     End Function
@@ -282,7 +282,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         ctrl1.NoWrap = true
         CType(ctrl1,Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "TableHead ")
         Dim ctrl2 As Global.System.Web.UI.WebControls.ImageButton
-        Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+        Dim parser As Global.System.Web.UI.IParserAccessor = ctrl1
         parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
         ctrl2 = Me.__BuildControl__control33
         parser.AddParsedSubObject(ctrl2)
@@ -319,7 +319,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         Dim ctrl1 As Global.System.Web.UI.HtmlControls.HtmlTableCell
         ctrl1 = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
         Dim ctrl2 As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-        Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+        Dim parser As Global.System.Web.UI.IParserAccessor = ctrl1
         parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                            "))
         ctrl2 = Me.__BuildControl__control35
         parser.AddParsedSubObject(ctrl2)
@@ -368,7 +368,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Sub __BuildControl__control15(ByVal __ctrl As Global.System.Web.UI.Control)
         Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlTableRow
-        Dim parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
+        Dim parser As Global.System.Web.UI.IParserAccessor = __ctrl
         parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                    "))
         ctrl = Me.__BuildControl__control16
         parser.AddParsedSubObject(ctrl)
@@ -573,7 +573,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
         Dim ctrl10 As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
         Dim ctrl11 As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim ctrl12 As Global.System.Web.UI.WebControls.ImageButton
-        Dim parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
+        Dim parser As Global.System.Web.UI.IParserAccessor = __ctrl
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(50737, 314, true))
         ctrl = Me.__BuildControl__control37
         parser.AddParsedSubObject(ctrl)
@@ -636,7 +636,7 @@ Partial Public Class dialysis_postdialysisassessment_aspx
     Private Sub __BuildControl__control13(ByVal __ctrl As Global.System.Web.UI.Control)
         Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlInputButton
         Dim ctrl1 As Global.System.Web.UI.WebControls.Repeater
-        Dim parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
+        Dim parser As Global.System.Web.UI.IParserAccessor = __ctrl
         parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                            "))
         ctrl = Me.__BuildControlbtnRpeaterFill
         parser.AddParsedSubObject(ctrl)

@@ -856,7 +856,7 @@ Namespace ASP
             Dim ctrl4 As Global.System.Web.UI.WebControls.ListItem
             Dim ctrl5 As Global.System.Web.UI.WebControls.ListItem
             Dim ctrl6 As Global.System.Web.UI.WebControls.ListItem
-            Dim parser As Global.System.Web.UI.IParserAccessor = CType(ctrl1,Global.System.Web.UI.IParserAccessor)
+            Dim parser As Global.System.Web.UI.IParserAccessor = ctrl1
             parser.AddParsedSubObject(ctrl2)
             ctrl3 = Me.__BuildControl__control51
             parser.AddParsedSubObject(ctrl3)
