@@ -98,20 +98,19 @@ Public Class Dialysis_PostDialysisAssessment
             FillDialysateData()
 
         End If
-        ExecuetScripts()
+        ExecuteScripts()
 
 
         Dim _dt1 As New DataTable
         Dim _Menu As New MenuBLL
         Dim _dtMenuDa As DataTable
         Dim _editAllowed As String = "N"
-        Dim _disableall As String = ""
-        Dim _dt1a As New DataTable
+        Dim _visitStatus As String = ""
         Dim _dlBlla As New DialysisBLL
         Dim _dtdialvis = _dlBlla.GetDialysisVisits(hidDvslno.Value, "")
 
         If _dtdialvis IsNot Nothing AndAlso _dtdialvis.Rows.Count > 0 Then
-            _disableall = IIf(IsDBNull(_dtdialvis.Rows(0)("Dvc_Status")), "", _dtdialvis.Rows(0)("Dvc_Status"))
+            _visitStatus = IIf(IsDBNull(_dtdialvis.Rows(0)("Dvc_Status")), "", _dtdialvis.Rows(0)("Dvc_Status"))
         End If
         _dt1 = _Menu.GetUserMenuData(HttpContext.Current.Session("HoCode"), HttpContext.Current.Session("UserCode"), HttpContext.Current.Session("UserName"), "DL", "S", "")
         If _dt1.Rows.Count > 0 Then
@@ -139,7 +138,7 @@ Public Class Dialysis_PostDialysisAssessment
 
         End If
 
-        If _disableall = "C" AndAlso _editAllowed = "N" Then
+        If _visitStatus = "C" AndAlso _editAllowed = "N" Then
             _readOnly = True
             _genFun.RunScript(Me, "$(document).ready(function() {    $('input, select,  textarea').attr('disabled','disabled'); });", False)
         End If
@@ -258,14 +257,13 @@ Public Class Dialysis_PostDialysisAssessment
         Dim _enddate As DateTime
 
         Dim _strstrtdial As String
-        _strstrtdial = ""
         _strstrtdial = _dlBll.getDialStartTime(hidDvslno.Value.Trim).Rows(0)("StartTime").ToString
         If _strstrtdial.Trim.Length > 0 Then
             If Not _genFun.ConvertToDate(txtDialEndTime.Value.Trim, _enddate, "dd/MM/yyyy hh:mm tt") Then
                 _genFun.RunScript(Me, "ShowError('Error','Error in dialysis start date');", False)
                 Exit Sub
             End If
-            If CType(_strstrtdial, DateTime) > CType(_enddate, DateTime) Then
+            If CType(_strstrtdial, DateTime) > _enddate Then
                 _genFun.RunScript(Me, "ShowError('Error','Dialysis start date is greater than end date');", False)
                 Exit Sub
             ElseIf hiddialStart.Value = "" Then
@@ -275,13 +273,13 @@ Public Class Dialysis_PostDialysisAssessment
             End If
 
             Dim _vnumber As String = hidDvslno.Value.Trim
-            Dim _hiddialvalid As String = hiddialStart.Value.Trim
+            Dim _staffCode As String = hiddialStart.Value.Trim
 
 
-            Dim _bln As Boolean = _dlBll.UpdateDialEndTime(_vnumber, _enddate, _hiddialvalid)
+            Dim _bln As Boolean = _dlBll.UpdateDialEndTime(_vnumber, _enddate, _staffCode)
             _ptBllObj.SavePatientDiseasesStatus(Request("Pt_No"), "DL", "Y"c)
             If _bln Then
-                ExecuetScripts()
+                ExecuteScripts()
             End If
 
         Else
@@ -290,7 +288,7 @@ Public Class Dialysis_PostDialysisAssessment
 
 
     End Sub
-    Private Sub ExecuetScripts()
+    Private Sub ExecuteScripts()
         Dim _dlBll As New DialysisBLL
         lblstTime.Style.Remove("display")
         lblstby.Style.Remove("display")
@@ -444,7 +442,7 @@ Public Class Dialysis_PostDialysisAssessment
         Finally
 
             FillRepeater()
-            ExecuetScripts()
+            ExecuteScripts()
             GetPostAssessment(hidDvslno.Value)
         End Try
     End Sub
@@ -543,11 +541,9 @@ Public Class Dialysis_PostDialysisAssessment
 
             If RepMedication.Items.Count > 0 Then
                 For Each row As RepeaterItem In RepMedication.Items
-                    Dim _gvn As CheckBox
                     Dim _medgiventime As DateTime = Nothing
                     Dim _mdsln As HiddenField
                     Dim _chked As HiddenField
-                    _gvn = CType(row.FindControl("ChkGiven"), CheckBox)
                     _mdsln = CType(row.FindControl("hidSlno"), HiddenField)
                     _chked = CType(row.FindControl("hidChkedTrue"), HiddenField)
                     Dim _date As HtmlInputText = CType(row.FindControl("txtDate"), HtmlInputText)
@@ -581,7 +577,7 @@ Public Class Dialysis_PostDialysisAssessment
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             Return False
         Finally
-            ExecuetScripts()
+            ExecuteScripts()
         End Try
     End Function
 #End Region
@@ -629,9 +625,8 @@ Public Class Dialysis_PostDialysisAssessment
                 Dim _txtRema As HtmlInputText
                 Dim _chked As HtmlInputCheckBox
                 Dim _txtdate As HtmlInputText
-                Dim _rcnt, sln, _ir As Integer
+                Dim sln, _ir As Integer
                 sln = 0
-                _rcnt = 0
                 Try
                     _hidcode = CType(e.Item.FindControl("hidFooterMedCode"), HtmlInputHidden)
                     _txtRema = CType(e.Item.FindControl("txtRemarks"), HtmlInputText)
@@ -643,14 +638,12 @@ Public Class Dialysis_PostDialysisAssessment
                         _genFun.RunScript(Me, "$('[id$=_txtMedDesc]').focus();", False)
                         Exit Sub
                     End If
-                    Dim _rpeater As Repeater = RepMedication
                     dt.Clear()
-                    Dim rcntt As Integer = RepMedication.Items.Count - 1
-                    For _ir = 0 To rcntt
+                    For _ir = 0 To RepMedication.Items.Count - 1
                         dr = dt.NewRow
                         sln = sln + 1
                         dr("slno") = sln
-                        Dim hidsd As HtmlInputHidden = _rpeater.Items(_ir).FindControl("hdnMediName")
+                        Dim hidsd As HtmlInputHidden = RepMedication.Items(_ir).FindControl("hdnMediName")
                         dr("ITC_DESC") = hidsd.Value
                         dt.Rows.Add(dr)
 
@@ -689,7 +682,7 @@ Public Class Dialysis_PostDialysisAssessment
                     _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
                     _genFun.RunScript(Me, "ShowError('Error','Failed to save Medication error->" & ex.Message.ToString & " ');", False)
                 Finally
-                    ExecuetScripts()
+                    ExecuteScripts()
                 End Try
         End Select
     End Sub
@@ -802,7 +795,6 @@ Public Class Dialysis_PostDialysisAssessment
             Dim dr As DataRow
             Dim rcnt As Integer
             Dim i As Integer
-            Dim _exprStr As String
             Dim j As Integer
             Dim _bllDate As DateTime
             Dim m As Integer
@@ -905,7 +897,6 @@ Public Class Dialysis_PostDialysisAssessment
                         _dt.Rows.Add(dr)
                     Next
                     Dim u1 As Control = RptDialyserUtilizationEntry.Controls(0).Controls(0)
-                    _exprStr = "Slno='" & CType(u1.FindControl("hidSlno"), HtmlInputHidden).Value & "'"
                     If Not _dt.Select("Slno='" & CType(u1.FindControl("hidSlno"), HtmlInputHidden).Value & "'").Count = 0 And hdnMode.Value = "E" Then
                         dr = _dt.Select("Slno='" & CType(u1.FindControl("hidSlno"), HtmlInputHidden).Value & "'").FirstOrDefault
                         dr("SAVED") = CType(u1.FindControl("HidSaved"), HtmlInputHidden).Value
@@ -944,11 +935,9 @@ Public Class Dialysis_PostDialysisAssessment
                 Case "EditRow"
                     Dim m2 As Control
                     hdnMode.Value = "E"
-                    Dim _rpeater5 As Repeater = RptDialyserUtilizationEntry
                     _dt.Clear()
-                    Dim rcntt5 As Integer = (RptDialyserUtilizationEntry.Items.Count - 1)
-                    For m = 0 To rcntt5
-                        If (e.CommandArgument = CType(_rpeater5.Items(m).FindControl("hidSlno"), HtmlInputHidden).Value) Then
+                    For m = 0 To (RptDialyserUtilizationEntry.Items.Count - 1)
+                        If (e.CommandArgument = CType(RptDialyserUtilizationEntry.Items(m).FindControl("hidSlno"), HtmlInputHidden).Value) Then
                             m2 = RptDialyserUtilizationEntry.Controls(0).Controls(0)
                             CType(m2.FindControl("hidDUSlno"), HtmlInputHidden).Value = CType(RptDialyserUtilizationEntry.Items(m).FindControl("hidSerialNo"), HtmlInputHidden).Value
                             CType(m2.FindControl("txtDialyserType"), HtmlInputText).Value = CType(RptDialyserUtilizationEntry.Items(m).FindControl("hidDialyser"), HtmlInputHidden).Value
@@ -965,69 +954,69 @@ Public Class Dialysis_PostDialysisAssessment
                             CType(m2.FindControl("HidSaved"), HtmlInputHidden).Value = CType(RptDialyserUtilizationEntry.Items(m).FindControl("HidSaved"), HtmlInputHidden).Value
                         End If
                     Next
-                    Dim _rpeater2 As Repeater = RptDialyserUtilizationEntry
+                    Dim _rpeater As Repeater = RptDialyserUtilizationEntry
                     _dt.Clear()
-                    Dim rcntt2 As Integer = (RptDialyserUtilizationEntry.Items.Count - 1)
-                    For j = 0 To rcntt2
+                    Dim rcntt As Integer = (RptDialyserUtilizationEntry.Items.Count - 1)
+                    For j = 0 To rcntt
                         dr = _dt.NewRow()
                         rcnt = (rcnt + 1)
                         ' GET DATA FORM EXISTING REPEATER
-                        dr("Slno") = CType(_rpeater2.Items(j).FindControl("hidSlno"), HtmlInputHidden).Value.Trim
-                        dr("DU_SLNO") = CType(_rpeater2.Items(j).FindControl("hidSerialNo"), HtmlInputHidden).Value.Trim
-                        If _genFun.ConvertToDate(CType(_rpeater2.Items(j).FindControl("hidDate"), HtmlInputHidden).Value.Trim, _bllDate, "dd/MM/yyyy hh:mm:ss tt") = False Then
+                        dr("Slno") = CType(_rpeater.Items(j).FindControl("hidSlno"), HtmlInputHidden).Value.Trim
+                        dr("DU_SLNO") = CType(_rpeater.Items(j).FindControl("hidSerialNo"), HtmlInputHidden).Value.Trim
+                        If _genFun.ConvertToDate(CType(_rpeater.Items(j).FindControl("hidDate"), HtmlInputHidden).Value.Trim, _bllDate, "dd/MM/yyyy hh:mm:ss tt") = False Then
                             _genFun.RunScript(Me, "$('#tab2').click();", True)
                             Throw New Exception("Error on date format of repeater hiden value")
                         End If
                         dr("DUD_DATE") = _bllDate
                         dr("PT_NO") = Request("Pt_No")
                         dr("DV_SLNO") = Request("VisitNo")
-                        dr("DT_CODE") = CType(_rpeater2.Items(j).FindControl("hidDialyserCode"), HtmlInputHidden).Value.Trim
-                        dr("DB_CODE") = CType(_rpeater2.Items(j).FindControl("hidDialyserBrandCode"), HtmlInputHidden).Value.Trim
-                        dr("DUC_DIALYSERID") = CType(_rpeater2.Items(j).FindControl("hidDilyserID"), HtmlInputHidden).Value.Trim
-                        dr("DUN_BLOODTUBINGS") = Val(CType(_rpeater2.Items(j).FindControl("hidBloodTubings"), HtmlInputHidden).Value.Trim)
-                        dr("DUN_FBV") = Val(CType(_rpeater2.Items(j).FindControl("hidFBV"), HtmlInputHidden).Value.Trim)
-                        dr("DUN_VOLPERCENTAGE") = Val(CType(_rpeater2.Items(j).FindControl("hidVolumePercent"), HtmlInputHidden).Value.Trim)
-                        dr("US_CODE") = CType(_rpeater2.Items(j).FindControl("hidUsCode"), HtmlInputHidden).Value.Trim
-                        dr("USC_NAME") = CType(_rpeater2.Items(j).FindControl("hidUsName"), HtmlInputHidden).Value.Trim
-                        dr("DTC_DESC") = CType(_rpeater2.Items(j).FindControl("hidDialyser"), HtmlInputHidden).Value.Trim
-                        dr("DBC_DESC") = CType(_rpeater2.Items(j).FindControl("hidDialyserBrandName"), HtmlInputHidden).Value.Trim
-                        dr("SAVED") = CType(_rpeater2.Items(j).FindControl("HidSaved"), HtmlInputHidden).Value.Trim
-                        dr("REMOVED") = CType(_rpeater2.Items(j).FindControl("hidRemoved"), HtmlInputHidden).Value.Trim
+                        dr("DT_CODE") = CType(_rpeater.Items(j).FindControl("hidDialyserCode"), HtmlInputHidden).Value.Trim
+                        dr("DB_CODE") = CType(_rpeater.Items(j).FindControl("hidDialyserBrandCode"), HtmlInputHidden).Value.Trim
+                        dr("DUC_DIALYSERID") = CType(_rpeater.Items(j).FindControl("hidDilyserID"), HtmlInputHidden).Value.Trim
+                        dr("DUN_BLOODTUBINGS") = Val(CType(_rpeater.Items(j).FindControl("hidBloodTubings"), HtmlInputHidden).Value.Trim)
+                        dr("DUN_FBV") = Val(CType(_rpeater.Items(j).FindControl("hidFBV"), HtmlInputHidden).Value.Trim)
+                        dr("DUN_VOLPERCENTAGE") = Val(CType(_rpeater.Items(j).FindControl("hidVolumePercent"), HtmlInputHidden).Value.Trim)
+                        dr("US_CODE") = CType(_rpeater.Items(j).FindControl("hidUsCode"), HtmlInputHidden).Value.Trim
+                        dr("USC_NAME") = CType(_rpeater.Items(j).FindControl("hidUsName"), HtmlInputHidden).Value.Trim
+                        dr("DTC_DESC") = CType(_rpeater.Items(j).FindControl("hidDialyser"), HtmlInputHidden).Value.Trim
+                        dr("DBC_DESC") = CType(_rpeater.Items(j).FindControl("hidDialyserBrandName"), HtmlInputHidden).Value.Trim
+                        dr("SAVED") = CType(_rpeater.Items(j).FindControl("HidSaved"), HtmlInputHidden).Value.Trim
+                        dr("REMOVED") = CType(_rpeater.Items(j).FindControl("hidRemoved"), HtmlInputHidden).Value.Trim
                         _dt.Rows.Add(dr)
                     Next
                     CType(RptDialyserUtilizationEntry.Controls(0).Controls(0).FindControl("txtDialyserType"), HtmlInputText).Focus()
                 Case "DeleteRow"
-                    Dim _rpeater3 As Repeater = RptDialyserUtilizationEntry
+                    Dim _rpeater As Repeater = RptDialyserUtilizationEntry
                     _dt.Clear()
-                    Dim rcntt3 As Integer = (RptDialyserUtilizationEntry.Items.Count - 1)
-                    For m = 0 To rcntt3
+                    Dim rcntt As Integer = (RptDialyserUtilizationEntry.Items.Count - 1)
+                    For m = 0 To rcntt
                         dr = _dt.NewRow()
                         rcnt = (rcnt + 1)
                         ' GET DATA FORM EXISTING REPEATER
-                        dr("Slno") = CType(_rpeater3.Items(m).FindControl("hidSlno"), HtmlInputHidden).Value.Trim
-                        dr("DU_SLNO") = CType(_rpeater3.Items(m).FindControl("hidSerialNo"), HtmlInputHidden).Value.Trim
-                        If _genFun.ConvertToDate(CType(_rpeater3.Items(m).FindControl("hidDate"), HtmlInputHidden).Value.Trim, _bllDate3, "dd/MM/yyyy hh:mm:ss tt") = False Then
+                        dr("Slno") = CType(_rpeater.Items(m).FindControl("hidSlno"), HtmlInputHidden).Value.Trim
+                        dr("DU_SLNO") = CType(_rpeater.Items(m).FindControl("hidSerialNo"), HtmlInputHidden).Value.Trim
+                        If _genFun.ConvertToDate(CType(_rpeater.Items(m).FindControl("hidDate"), HtmlInputHidden).Value.Trim, _bllDate3, "dd/MM/yyyy hh:mm:ss tt") = False Then
                             _genFun.RunScript(Me, "$('#tab2').click();", True)
                             Throw New Exception("Error on date format of repeater hiden value")
                         End If
                         dr("DUD_DATE") = _bllDate3
                         dr("PT_NO") = Request("Pt_No")
                         dr("DV_SLNO") = Request("VisitNo")
-                        dr("DB_CODE") = CType(_rpeater3.Items(m).FindControl("hidDialyserBrandCode"), HtmlInputHidden).Value.Trim
-                        dr("DT_CODE") = CType(_rpeater3.Items(m).FindControl("hidDialyserCode"), HtmlInputHidden).Value.Trim
-                        dr("DUC_DIALYSERID") = CType(_rpeater3.Items(m).FindControl("hidDilyserID"), HtmlInputHidden).Value.Trim
-                        dr("DUN_BLOODTUBINGS") = Val(CType(_rpeater3.Items(m).FindControl("hidBloodTubings"), HtmlInputHidden).Value.Trim)
-                        dr("DUN_FBV") = Val(CType(_rpeater3.Items(m).FindControl("hidFBV"), HtmlInputHidden).Value.Trim)
-                        dr("DUN_VOLPERCENTAGE") = Val(CType(_rpeater3.Items(m).FindControl("hidVolumePercent"), HtmlInputHidden).Value.Trim)
-                        dr("US_CODE") = CType(_rpeater3.Items(m).FindControl("hidUsCode"), HtmlInputHidden).Value.Trim
-                        dr("USC_NAME") = CType(_rpeater3.Items(m).FindControl("hidUsName"), HtmlInputHidden).Value.Trim
-                        dr("DTC_DESC") = CType(_rpeater3.Items(m).FindControl("hidDialyser"), HtmlInputHidden).Value.Trim
-                        dr("DBC_DESC") = CType(_rpeater3.Items(m).FindControl("hidDialyserBrandName"), HtmlInputHidden).Value.Trim
-                        dr("SAVED") = CType(_rpeater3.Items(m).FindControl("HidSaved"), HtmlInputHidden).Value.Trim
-                        If (e.CommandArgument = CType(_rpeater3.Items(m).FindControl("hidSlno"), HtmlInputHidden).Value.Trim) Then
+                        dr("DB_CODE") = CType(_rpeater.Items(m).FindControl("hidDialyserBrandCode"), HtmlInputHidden).Value.Trim
+                        dr("DT_CODE") = CType(_rpeater.Items(m).FindControl("hidDialyserCode"), HtmlInputHidden).Value.Trim
+                        dr("DUC_DIALYSERID") = CType(_rpeater.Items(m).FindControl("hidDilyserID"), HtmlInputHidden).Value.Trim
+                        dr("DUN_BLOODTUBINGS") = Val(CType(_rpeater.Items(m).FindControl("hidBloodTubings"), HtmlInputHidden).Value.Trim)
+                        dr("DUN_FBV") = Val(CType(_rpeater.Items(m).FindControl("hidFBV"), HtmlInputHidden).Value.Trim)
+                        dr("DUN_VOLPERCENTAGE") = Val(CType(_rpeater.Items(m).FindControl("hidVolumePercent"), HtmlInputHidden).Value.Trim)
+                        dr("US_CODE") = CType(_rpeater.Items(m).FindControl("hidUsCode"), HtmlInputHidden).Value.Trim
+                        dr("USC_NAME") = CType(_rpeater.Items(m).FindControl("hidUsName"), HtmlInputHidden).Value.Trim
+                        dr("DTC_DESC") = CType(_rpeater.Items(m).FindControl("hidDialyser"), HtmlInputHidden).Value.Trim
+                        dr("DBC_DESC") = CType(_rpeater.Items(m).FindControl("hidDialyserBrandName"), HtmlInputHidden).Value.Trim
+                        dr("SAVED") = CType(_rpeater.Items(m).FindControl("HidSaved"), HtmlInputHidden).Value.Trim
+                        If (e.CommandArgument = CType(_rpeater.Items(m).FindControl("hidSlno"), HtmlInputHidden).Value.Trim) Then
                             dr("REMOVED") = 1
                         Else
-                            dr("REMOVED") = CType(_rpeater3.Items(m).FindControl("hidRemoved"), HtmlInputHidden).Value
+                            dr("REMOVED") = CType(_rpeater.Items(m).FindControl("hidRemoved"), HtmlInputHidden).Value
                         End If
                         _dt.Rows.Add(dr)
                     Next
